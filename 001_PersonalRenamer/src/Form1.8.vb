@@ -116,7 +116,7 @@ Partial Public Class Form1
                 ToolStripProgressBar1.Maximum = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text).Count
             End If
             Dim di As System.IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
-            For Each FileName In My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text)
+            For Each FileName As String In My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text)
                 If usefilesinlistview1 = True And filenames_list_wout_fullpath.Contains(My.Computer.FileSystem.GetName(FileName)) = False Then
                     Continue For
                 End If
