@@ -403,7 +403,7 @@ Partial Public Class Form1
         Form3.Focus()
     End Sub
 
-    Private Sub Form1_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ComboBox_Source_Dir.Size = New Size(MenuStrip3.Size.Width - ComboBox_SourceDir_Wildcard.Size.Width - button_sourcedirup.Width - 24, ComboBox_Source_Dir.Size.Height)
         If buttoncopyormove.Visible = True Then
             ComboBox_Destination_dir.Size = New Size((ToolStrip6.Size.Width - buttoncopyormove.Width - 60), ComboBox_Destination_dir.Size.Height)

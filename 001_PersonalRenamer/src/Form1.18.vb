@@ -48,7 +48,7 @@ Partial Public Class Form1
 
 
     'SAVES SETTINGS ON CLOSING THE PROGRAM
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If My.Settings.savesettingstofileonshutdown = True Then 'if the settings bool is true then save the settings file on shutdown
             saveallrenamesettings(My.Settings.settingsfiletoloadatstartup)
         End If
@@ -76,7 +76,7 @@ Partial Public Class Form1
 
 
     'handles making the form visible
-    Private Sub Form1_VisibleChanged(sender As Object, e As System.EventArgs)
+    Private Sub Form1_VisibleChanged(sender As Object, e As System.EventArgs) Handles Me.VisibleChanged
         checkservicestatus()
     End Sub
 

@@ -238,7 +238,7 @@ Partial Public Class Form1
     ''' The effect is set only for file lists. Any other data keeps the default effect, and the drop
     ''' is refused.
     ''' </summary>
-    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub Form1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragEnter
         ' Verify that dropped item is list of files. 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
 
@@ -249,7 +249,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub Form1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Me.DragDrop
         Me.Show()
         ' Turning TopMost on and then off brings the window to the front without keeping it above
         ' other windows.
@@ -288,11 +288,11 @@ Partial Public Class Form1
 
                 End If
 
-                ' A trailing backslash is added so that joining the folder and a file name gives a
+                ' A trailing separator is added so that joining the folder and a file name gives a
                 ' full path, and so the comparison below matches. For example, "C:\Pics" becomes
                 ' "C:\Pics\".
-                If Not InStrRev(SourcefolderName, "\") = Len(SourcefolderName) Then
-                    SourcefolderName = SourcefolderName & "\"
+                If Not InStrRev(SourcefolderName, Path.DirectorySeparatorChar) = Len(SourcefolderName) Then
+                    SourcefolderName = SourcefolderName & Path.DirectorySeparatorChar
                 End If
 
                 ' Paths are compared without regard to case. The list is cleared and the history

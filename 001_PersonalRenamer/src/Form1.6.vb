@@ -55,7 +55,7 @@ Partial Public Class Form1
     ''' The undo list is cleared and saved on dispose, so an undo history never carries into the
     ''' next session.
     ''' </summary>
-    Private Sub Form1_Disposed(sender As Object, e As System.EventArgs)
+    Private Sub Form1_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
         My.Settings.UNDOLIST = Nothing
         My.Settings.Save()
 
@@ -65,7 +65,7 @@ Partial Public Class Form1
     ''' Preferences, images and the explorer are loaded before the column widths and the service
     ''' check are applied.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.Title & " " & My.Application.Info.Version.ToString
         filter_history_load()
         Source_dir_cache_locations_load()

@@ -36,7 +36,7 @@ Partial Class Form2
         Me.ListBox_dest = New System.Windows.Forms.ListBox
         Me.StatusStrip2 = New System.Windows.Forms.StatusStrip
         Me.Label_destinationfiles = New System.Windows.Forms.ToolStripStatusLabel
-        Me.ServiceController1 = New System.ServiceProcess.ServiceController
+        Me.ServiceController1 = New ServiceController
         Me.SplitContainer_foldersandlogs = New System.Windows.Forms.SplitContainer
         Me.SplitContainer_logs = New System.Windows.Forms.SplitContainer
         Me.ListBox_ServiceMonitorStatus = New System.Windows.Forms.ListBox
@@ -658,7 +658,7 @@ Partial Class Form2
     Friend WithEvents StatusStrip2 As System.Windows.Forms.StatusStrip
     Friend WithEvents Label_sourcefiles As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Label_destinationfiles As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ServiceController1 As System.ServiceProcess.ServiceController
+    Friend WithEvents ServiceController1 As ServiceController
     Friend WithEvents SplitContainer_foldersandlogs As System.Windows.Forms.SplitContainer
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents ToolStripMenuItem_view As System.Windows.Forms.ToolStripMenuItem

@@ -235,20 +235,18 @@ Public Class PRMonitorService
                 If findsetting("CheckBox_removeallletters") = "True" Then
                     firststring = remove_all_letters(firststring)
                 End If
-                If findsetting("CheckBox_removeallspaces.Checked") = "True" Then
+                If findsetting("CheckBox_removeallspaces") = "True" Then
                     firststring = remove_all_spaces(firststring)
                 End If
-                If findsetting("CheckBox_removeallsymbols.Checked") = "True" Then
+                If findsetting("CheckBox_removeallsymbols") = "True" Then
                     firststring = remove_all_symbols(firststring)
                 End If
 
                 doublecarray = Nothing
-                ' This outer test reads keys ending in ".Checked", while the inner tests read the
-                ' bare names, so a trim runs only when both forms are "True".
-                If findsetting("Checkbox_filetrimleft.Checked") = "True" Or _
-                findsetting("Checkbox_filetrimleft2.Checked") = "True" Or _
-                findsetting("Checkbox_filetrimright.Checked") = "True" Or _
-                findsetting("Checkbox_filetrimright2.Checked") = "True" Then
+                If findsetting("Checkbox_filetrimleft") = "True" Or _
+                findsetting("Checkbox_filetrimleft2") = "True" Or _
+                findsetting("Checkbox_filetrimright") = "True" Or _
+                findsetting("Checkbox_filetrimright2") = "True" Then
                     If findsetting("NumericUpDown_trimleft") > 0 Then
                         ' The first trimstart characters are set aside, the trim works on the
                         ' rest, and they are put back in front. "ABCDEFG" with trimstart 2 and
@@ -328,9 +326,7 @@ Public Class PRMonitorService
                 End If
             End If
             stringout = firststring & fileextension
-            ' The outer test reads the end-string key with ".Checked" and the inner tests read it
-            ' without, so end text is added only when both are "True".
-            If findsetting("CheckBox_custombeginningstring") = "True" Or findsetting("CheckBox_customendstring.Checked") = "True" Then
+            If findsetting("CheckBox_custombeginningstring") = "True" Or findsetting("CheckBox_customendstring") = "True" Then
                 If findsetting("CheckBox_custombeginningstring") = "True" And findsetting("CheckBox_customendstring") = "True" Then
                     ' Custom text is added after all replacements, so replacement pairs never
                     ' touch it, and it is still added when the entire filename is replaced.
@@ -405,7 +401,7 @@ Public Class PRMonitorService
 
         ElseIf findsetting("CheckBox_useconslettersafterfile") = "True" Then
             logitem("Consecutive letter after file selected")
-            If Not findsetting("CheckBox_conslettercase") = "True" Then
+            If Not findsetting("CheckBox_conslettercase2") = "True" Then
                 firstcons = firstcons & addspace2 & itl(Me.numberend)
             Else
                 firstcons = firstcons & addspace2 & LCase(itl(Me.numberend))
@@ -520,14 +516,14 @@ Public Class PRMonitorService
         Me.numberend = findsetting("NumericUpDown_beginconsecwithnum2")
 
         If Not findsetting("REPLACECHARS") = Nothing Then
-            ' Pairs are separated by '?', for example "a | b?c | d".
-            Me.msettingsnamereplace = Split(findsetting("REPLACECHARS"), "?")
+            ' Each pair follows a '?', for example "?a | b?c | d"; Mid drops the leading '?'.
+            Me.msettingsnamereplace = Split(Mid(findsetting("REPLACECHARS"), 2), "?")
         Else
             Me.msettingsnamereplace = Nothing
         End If
 
         If Not findsetting("REPLACEEXTENSIONS") = Nothing Then
-            Me.msettingsextensionreplace = Split(findsetting("REPLACEEXTENSIONS"), "?")
+            Me.msettingsextensionreplace = Split(Mid(findsetting("REPLACEEXTENSIONS"), 2), "?")
         Else
             Me.msettingsextensionreplace = Nothing
         End If
@@ -559,6 +555,7 @@ Public Class PRMonitorService
 
     Private Sub ToolStripMenuItem_ResumeServicemonitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_ResumeServicemonitor.Click
         Me.ToolStripMenuItem_ResumeServicemonitor.Visible = False
+        OnContinue()
     End Sub
 
     Private Sub PRSnotify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PRSnotify.Click

@@ -3,19 +3,56 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub ProgramStartOpensMainWindow()
-        Dim seen As String = Nothing
+    Public Sub ProgramStartOpensMainWindowWithTitleTreeAndPreferences()
+        Personal_Renamer.My.MySettings.Default.Reset()
+        Personal_Renamer.My.MySettings.Default.showfilelistgridlines = True
+        Dim title As String = Nothing, treenodes As Integer, gridlines As Boolean
         Dim closer As New Timer With {.Interval = 500}
         AddHandler closer.Tick, Sub()
                                     closer.Stop()
-                                    Dim main As Form = Application.OpenForms("Form1")
-                                    If main IsNot Nothing AndAlso main.Visible Then seen = main.Text
-                                    If main IsNot Nothing Then main.Close()
+                                    Dim main As Form1 = Application.OpenForms("Form1")
+                                    title = main.Text
+                                    treenodes = main.TreeView1.Nodes.Count
+                                    gridlines = main.ListView1.GridLines
+                                    main.Close()
                                 End Sub
         closer.Start()
         Personal_Renamer.My.MyProject.Application.Run(New String() {})
         closer.Dispose()
-        Assert.NotNull(seen)
+        Assert.StartsWith("Personal Renamer ", title)
+        Assert.True(treenodes > 0)
+        Assert.True(gridlines)
+    End Sub
+
+    <Fact>
+    Public Sub SettingsFileIsSavedAtShutdownAndLoadedAtStartup()
+        Dim settingsfile As String = TempFolder() & "rename.ini"
+        Dim form As Form1 = OpenMain()
+        Personal_Renamer.My.MySettings.Default.settingsfiletoloadatstartup = settingsfile
+        Personal_Renamer.My.MySettings.Default.savesettingstofileonshutdown = True
+        form.CheckBox_filenameuppercase.Checked = True
+        CloseMain(form)
+        Assert.True(File.Exists(settingsfile))
+
+        Personal_Renamer.My.MySettings.Default.savesettingstofileonshutdown = False
+        Personal_Renamer.My.MySettings.Default.loadsettingsfileatstartup = True
+        form = OpenMain(keepsettings:=True)
+        Dim loaded As Boolean = form.CheckBox_filenameuppercase.Checked
+        CloseMain(form)
+        Assert.True(loaded)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFilesOfAFolderAreListedAsSource()
+        Dim folder As String = TempFolder("a.txt", "b.txt", "c.txt")
+        Dim form As Form1 = OpenMain()
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {folder & "a.txt", folder & "b.txt"})
+        Run(form, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
+        Dim source As String = form.ComboBox_Source_Dir.Text
+        Dim listed As String() = form.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(n) n).ToArray()
+        CloseMain(form)
+        Assert.Equal(folder, source)
+        Assert.Equal(New String() {"a.txt", "b.txt"}, listed)
     End Sub
 
 End Class

@@ -1,0 +1,79 @@
+' Stand-in for the Windows service manager (System.ServiceProcess.ServiceController), which this
+' machine lacks. It hands the service on to Debian's mono-service, which hosts PRService1.exe (found
+' beside the program, in its folder) under a lock file holding the service's pid. Only the members the program calls.
+Public Class ServiceController
+
+    Public Property ServiceName As String
+    Public Property MachineName As String = "."
+    Private paused As Boolean
+
+    Private ReadOnly Property LockFile As String
+        Get
+            Return IO.Path.Combine(IO.Path.GetTempPath(), ServiceName & ".lock")
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The pid in the lock file while that process lives, else 0.
+    ''' </summary>
+    Private Function ServicePid() As Integer
+        Try
+            Dim pid As Integer = CInt(IO.File.ReadAllText(LockFile).Trim())
+            If Not Process.GetProcessById(pid).HasExited Then Return pid
+        Catch ex As Exception
+        End Try
+        Return 0
+    End Function
+
+    Public ReadOnly Property Status As System.ServiceProcess.ServiceControllerStatus
+        Get
+            If ServicePid() = 0 Then Return System.ServiceProcess.ServiceControllerStatus.Stopped
+            If paused Then Return System.ServiceProcess.ServiceControllerStatus.Paused
+            Return System.ServiceProcess.ServiceControllerStatus.Running
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Each argument is passed whole: quoted, with the backslashes before a quote or the end doubled.
+    ''' </summary>
+    Private Shared Function Quote(ByVal argument As String) As String
+        Dim quoted As String = Text.RegularExpressions.Regex.Replace(argument, "(\\*)""", "$1$1\""")
+        Return """" & Text.RegularExpressions.Regex.Replace(quoted, "(\\+)$", "$1$1") & """"
+    End Function
+
+    Public Sub Start(ByVal args() As String)
+        Dim arguments As New List(Of String) From {"/usr/lib/mono/4.5/mono-service.exe", "-d:" & AppDomain.CurrentDomain.BaseDirectory, "-l:" & LockFile, "-n:" & ServiceName, "PRService1.exe"}
+        arguments.AddRange(args)
+        Dim host As Process = Process.Start(New ProcessStartInfo("mono", String.Join(" ", arguments.Select(AddressOf Quote))) With {.UseShellExecute = False})
+        paused = False
+        Do Until ServicePid() <> 0
+            If host.HasExited Then Throw New InvalidOperationException("The service " & ServiceName & " ended before it started (exit code " & host.ExitCode & ").")
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+    Private Sub Signal(ByVal name As String)
+        Process.Start("kill", "-" & name & " " & ServicePid()).WaitForExit()
+    End Sub
+
+    Public Sub [Stop]()
+        Signal("TERM")
+    End Sub
+
+    Public Sub Pause()
+        Signal("USR1")
+        paused = True
+    End Sub
+
+    Public Sub [Continue]()
+        Signal("USR2")
+        paused = False
+    End Sub
+
+    Public Sub WaitForStatus(ByVal desiredStatus As System.ServiceProcess.ServiceControllerStatus)
+        Do Until Status = desiredStatus
+            Threading.Thread.Sleep(100)
+        Loop
+    End Sub
+
+End Class
