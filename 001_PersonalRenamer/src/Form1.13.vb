@@ -166,7 +166,6 @@ Partial Public Class Form1
     Private Sub SplitButton_consletters1_ButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SplitButton_consletters1.ButtonClick
 
         ' This follows the same rule as the numbers button: at most one counter type is active.
-        ' Only this handler sets autopopulatelistbox2.
         If Me.SplitButton_consletters1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
             Me.SplitButton_consletters1.DisplayStyle = ToolStripItemDisplayStyle.Text
 

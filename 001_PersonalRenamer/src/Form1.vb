@@ -151,10 +151,10 @@ Partial Public Class Form1
 
 #Region "Global Variablesddd"
     ''' <summary>
-    ''' A Boolean field starts as False, so preview auto-population stays off until some code sets
-    ''' this field.
+    ''' Starts as True, so the preview fills from the start; loading a settings file turns it off
+    ''' while the file is read.
     ''' </summary>
-    Public autopopulatelistbox2 As Boolean                                      'This is a global variable that is used to automatically populate the listbox2 with preview files
+    Public autopopulatelistbox2 As Boolean = True                               'This is a global variable that is used to automatically populate the listbox2 with preview files
     ''' <summary>
     ''' This field starts as False, so the False case described in the comment on this line is the
     ''' one in effect until something assigns it.
