@@ -55,4 +55,28 @@ Public Class StartTests
         Assert.Equal(New String() {"a.txt", "b.txt"}, listed)
     End Sub
 
+    <Fact>
+    Public Sub HelpMenuOpensTheAboutBoxAndTheHelpWindow()
+        Dim form As Form1 = OpenMain()
+        Dim about As String = Nothing
+        Dim closer As New Timer With {.Interval = 300}
+        AddHandler closer.Tick, Sub()
+                                    Dim box As AboutBox1 = Application.OpenForms.OfType(Of AboutBox1)().FirstOrDefault()
+                                    If box Is Nothing Then Return
+                                    closer.Stop()
+                                    about = box.LabelInfo.Text
+                                    box.DialogResult = DialogResult.OK
+                                End Sub
+        closer.Start()
+        Run(form, "AboutToolStripMenuItem1_Click", Nothing, EventArgs.Empty)
+        closer.Dispose()
+        Run(form, "HelpToolStripMenuItem2_Click", Nothing, EventArgs.Empty)
+        Dim help As Helpform = Application.OpenForms.OfType(Of Helpform)().First()
+        Dim helptext As String = help.TextBoxHelp.Text
+        help.Dispose()
+        CloseMain(form)
+        Assert.StartsWith("Personal Renamer" & vbCrLf & "Version 1.0.0.0", about)
+        Assert.Contains("Start Advanced Rename", helptext)
+    End Sub
+
 End Class
