@@ -348,7 +348,7 @@ Partial Public Class Form1
                         ' question icon, and the tooltip stays Nothing.
                         Try
                             'Show large icon
-                            Dim mybmp As New Bitmap(myInfo.Name)
+                            Dim mybmp As New Bitmap(myInfo.FullName)
                             Dim myImage As Image = mybmp.GetThumbnailImage(mythumbnailsize.Width, mythumbnailsize.Height, myCallback, IntPtr.Zero)
                             ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(myInfo.Name), myImage)
                             ' Sizes are in units of 1000 bytes rounded to two places; 1536 bytes
@@ -356,7 +356,7 @@ Partial Public Class Form1
                             ttoolstip = "File size = " & Math.Round(myInfo.Length / 1000, 2).ToString & "KB" & vbCr & vbCr & "Image Properties:" & vbCr & "Width = " & mybmp.Width.ToString & vbCr & "Height = " & mybmp.Height.ToString & vbCr & "Horizontal Resolution = " & mybmp.HorizontalResolution.ToString & " dpi" & vbCr & "Verticall Resolution = " & mybmp.VerticalResolution.ToString & " dpi" & vbCr
                         Catch
                             'Show Question Icon (For no thumbnail)
-                            ImageListfiles1.Images.Add(My.Resources.Question)
+                            ImageListfiles1.Images.Add(item.ImageKey, My.Resources.Question)
                         End Try
                         item.ToolTipText = ttoolstip
                     ElseIf comboboxlistviewtype.SelectedIndex = 1 Then

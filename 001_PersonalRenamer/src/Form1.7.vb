@@ -19,11 +19,11 @@ Partial Public Class Form1
                     RENAMEDFILEORNAME = ComboBox_Destination_dir.Text & ORIGNALFILENAMEORNAME
                     ' Skipped when the new name equals the old one or the target already exists,
                     ' so an existing file is never overwritten.
-                    If Not item.Text = ListView2.Items(ListView1.Items.IndexOf(item)).Text And Not My.Computer.FileSystem.FileExists(RENAMEDFILEORNAME) Then
+                    If Not item.Text = ListView2.Items(ListView1.Items.IndexOf(item)).Text And Not If(My.Settings.FOLDERMODE, My.Computer.FileSystem.DirectoryExists(RENAMEDFILEORNAME), My.Computer.FileSystem.FileExists(RENAMEDFILEORNAME)) Then
                         Try
                             ' RenameFile takes only the new name, not a path; the file stays in
                             ' the source directory.
-                            My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & item.Text, ListView2.Items(ListView1.Items.IndexOf(item)).Text)
+                            If My.Settings.FOLDERMODE Then My.Computer.FileSystem.RenameDirectory(ComboBox_Source_Dir.Text & item.Text, ListView2.Items(ListView1.Items.IndexOf(item)).Text) Else My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & item.Text, ListView2.Items(ListView1.Items.IndexOf(item)).Text)
                             ' The "R", "M" and "C" codes record whether the undo entry is a
                             ' rename, a move or a copy.
                             SAVERENAMETOUNDOLIST("R", ComboBox_Source_Dir.Text & item.Text, ComboBox_Destination_dir.Text & ListView2.Items(ListView1.Items.IndexOf(item)).Text)
@@ -57,13 +57,13 @@ Partial Public Class Form1
                     RENAMEDFILEORNAME = ComboBox_Destination_dir.Text & ORIGNALFILENAMEORNAME
                     ' Copy or move needs an existing source and a free target; otherwise the file
                     ' is only logged as skipped.
-                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.Text) And Not My.Computer.FileSystem.FileExists(RENAMEDFILEORNAME) Then
+                    If If(My.Settings.FOLDERMODE, My.Computer.FileSystem.DirectoryExists(ComboBox_Source_Dir.Text & item.Text) And Not My.Computer.FileSystem.DirectoryExists(RENAMEDFILEORNAME), My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.Text) And Not My.Computer.FileSystem.FileExists(RENAMEDFILEORNAME)) Then
                         ' While Timer2 runs, files are always moved, whatever the button says.
                         If buttoncopyormove.Text Like "Move*" Or Timer2.Enabled = True Then
                             StatusLabel.Text = "Moving & Renaming < " & item.Text & " >"
                             StatusStrip1.Refresh()
                             Try
-                                My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME)
+                                If My.Settings.FOLDERMODE Then My.Computer.FileSystem.MoveDirectory(ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME) Else My.Computer.FileSystem.MoveFile(ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME)
                                 SAVERENAMETOUNDOLIST("M", ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME)
                                 If My.Settings("LOGFILERENAMES") = True Then
                                     logitem("Moved File [" & ComboBox_Source_Dir.Text & item.Text & "]      -      [" & RENAMEDFILEORNAME & "]")
@@ -77,7 +77,7 @@ Partial Public Class Form1
                             StatusLabel.Text = "Copying & Renaming < " & item.Text & " >"
                             StatusStrip1.Refresh()
                             Try
-                                My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME)
+                                If My.Settings.FOLDERMODE Then My.Computer.FileSystem.CopyDirectory(ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME) Else My.Computer.FileSystem.CopyFile(ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME)
                                 SAVERENAMETOUNDOLIST("C", ComboBox_Source_Dir.Text & item.Text, RENAMEDFILEORNAME)
                                 If My.Settings("LOGFILERENAMES") = True Then
                                     logitem("Copied File [" & ComboBox_Source_Dir.Text & item.Text & "]      -      [" & RENAMEDFILEORNAME & "]")

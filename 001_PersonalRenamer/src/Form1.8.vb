@@ -159,7 +159,7 @@ Partial Public Class Form1
                         Catch
 
                             ' Files that cannot be loaded as images get the placeholder icon.
-                            ImageListfiles1.Images.Add(My.Resources.Question)
+                            ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(FileName), My.Resources.Question)
 
 
                         End Try
