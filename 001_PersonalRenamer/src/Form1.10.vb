@@ -304,8 +304,6 @@ Partial Public Class Form1
             DisableRenameStart("Source directory does not exist.")
         End If
 
-        Call checkforinvalidchars()
-
         ListView2.SelectedItems.Clear()
 
 
@@ -347,6 +345,8 @@ Partial Public Class Form1
         Else
             DisableRenameStart(statusmessage)
         End If
+        ' Checked last, so invalid characters keep Start disabled whatever the name tests found.
+        Call checkforinvalidchars()
 
     End Sub
 

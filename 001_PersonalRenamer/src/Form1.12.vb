@@ -323,6 +323,7 @@ checknewname:
             While ListBox_Replacechars1.SelectedIndices.Count > 0
                 For Each item In ListBox_Replacechars1.SelectedIndices
                     ListBox_Replacechars1.Items.RemoveAt(item)
+                    Exit For
                 Next
             End While
             madechanges = True
@@ -337,6 +338,7 @@ checknewname:
             While ListBox_replacementextensions.SelectedIndices.Count > 0
                 For Each item In ListBox_replacementextensions.SelectedIndices
                     ListBox_replacementextensions.Items.RemoveAt(item)
+                    Exit For
                 Next
             End While
             madechanges = True
