@@ -79,4 +79,21 @@ Public Class StartTests
         Assert.Contains("Start Advanced Rename", helptext)
     End Sub
 
+    <Fact>
+    Public Sub SavedPreferencesAndUntouchedDefaultsLoadBackAtTheNextStart()
+        Dim settings = Personal_Renamer.My.MySettings.Default
+        For Each saved As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(f) f.Contains("PersonalRenamer.Tests_"))
+            File.Delete(saved)
+        Next
+        settings.Reload()
+        Dim readatstart() As Object = {settings.ERRORCOLOR, settings.listview1shownheaders, settings.Name}
+        settings.showfilelistgridlines = True
+        settings.Save()
+        settings.Reload()
+        Assert.True(settings.showfilelistgridlines)
+        Assert.Equal(Drawing.Color.PaleVioletRed, settings.ERRORCOLOR)
+        Assert.Equal("123456", settings.listview1shownheaders)
+        Assert.Equal("Personal Renamer", settings.Name)
+    End Sub
+
 End Class
