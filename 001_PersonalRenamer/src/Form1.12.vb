@@ -64,12 +64,12 @@ nextname:
                         newname = UCase(thefiles.Item(0))
                     End If
                 End If
-                ' Custom text is added only when the matching menu item is both enabled and
-                ' checked. If neither placement applies, the text is ignored for this item.
+                ' Custom text is added where the checked menu item places it. When the filename is
+                ' replaced, newname is empty, so either placement gives the text alone.
                 If textboxquickrename.Text <> String.Empty Then
-                    If AfterExistingFilenameToolStripMenuItem.Enabled And AfterExistingFilenameToolStripMenuItem.Checked Then
+                    If AfterExistingFilenameToolStripMenuItem.Checked Then
                         newname = newname & textboxquickrename.Text
-                    ElseIf BeforeFilenameToolStripMenuItem.Enabled And BeforeFilenameToolStripMenuItem.Checked Then
+                    ElseIf BeforeFilenameToolStripMenuItem.Checked Then
                         newname = textboxquickrename.Text & newname
                     End If
                 End If

@@ -851,6 +851,7 @@ Partial Class Form1
         '
         Me.textboxquickrename.Name = "textboxquickrename"
         Me.textboxquickrename.Size = New System.Drawing.Size(151, 25)
+        Me.textboxquickrename.Control.MinimumSize = New System.Drawing.Size(151, 0)
         Me.textboxquickrename.ToolTipText = "Name to give renamed files"
         '
         'StatusStrip4

@@ -296,9 +296,9 @@ Partial Public Class Form1
         End If
         If Not textboxquickrename.Text = String.Empty Then
             'beforefilename
-            If AfterExistingFilenameToolStripMenuItem.Enabled And AfterExistingFilenameToolStripMenuItem.Checked Then
+            If AfterExistingFilenameToolStripMenuItem.Checked Then
                 filenname = filenname & textboxquickrename.Text
-            ElseIf BeforeFilenameToolStripMenuItem.Enabled And BeforeFilenameToolStripMenuItem.Checked Then
+            ElseIf BeforeFilenameToolStripMenuItem.Checked Then
                 filenname = textboxquickrename.Text & filenname
             End If
         End If
