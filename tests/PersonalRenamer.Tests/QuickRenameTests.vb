@@ -49,6 +49,7 @@ Public Class QuickRenameTests
         form.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "keep.txt").Selected = True
         form.Buttonquickrenameucase.PerformClick()
         form.SplitButton_consletters1.PerformButtonClick()
+        Assert.True(form.textboxquickrename.Bounds.Width > 100, "the custom text box has no room to type in")
         form.textboxquickrename.Text = "new_"
         form.BeforeFilenameToolStripMenuItem.PerformClick()
         Assert.Equal("[new_FILENAMEA.ext]", form.Label_quickrenamesample.Text)
