@@ -109,15 +109,15 @@ Partial Public Class Form1
                         ' RenameFile takes only a new name, not a path, so GetName strips the
                         ' folder from the original path. The file stays in the folder of its new
                         ' path.
-                        My.Computer.FileSystem.RenameFile(splititem(1), My.Computer.FileSystem.GetName(splititem(2))) 'change the file name back to original name
+                        If My.Computer.FileSystem.DirectoryExists(splititem(1)) Then My.Computer.FileSystem.RenameDirectory(splititem(1), My.Computer.FileSystem.GetName(splititem(2))) Else My.Computer.FileSystem.RenameFile(splititem(1), My.Computer.FileSystem.GetName(splititem(2))) 'change the file name back to original name
                         logitem("UNDO a Rename: [" & splititem(1) & "]  -  [" & My.Computer.FileSystem.GetName(splititem(2)) & "] Renamed")
                     Case "C" 'items if this was a COPY action
-                        My.Computer.FileSystem.DeleteFile(splititem(1)) 'delete the copied file with the new name since the copy is a duplicate file of the original
+                        If My.Computer.FileSystem.DirectoryExists(splititem(1)) Then My.Computer.FileSystem.DeleteDirectory(splititem(1), FileIO.DeleteDirectoryOption.DeleteAllContents) Else My.Computer.FileSystem.DeleteFile(splititem(1)) 'delete the copied file with the new name since the copy is a duplicate file of the original
                         logitem("UNDO a Copy: [" & splititem(1) & "] Deleted")
                     Case "M" 'items if this was a MOVE action
                         ' A move is undone with both full paths, because the original folder can
                         ' differ from the current one.
-                        My.Computer.FileSystem.MoveFile(splititem(1), splititem(2)) 'move the file back to the original location
+                        If My.Computer.FileSystem.DirectoryExists(splititem(1)) Then My.Computer.FileSystem.MoveDirectory(splititem(1), splititem(2)) Else My.Computer.FileSystem.MoveFile(splititem(1), splititem(2)) 'move the file back to the original location
                         logitem("UNDO a Move: [" & splititem(1) & "]  -  [" & splititem(2) & "] Moved")
                 End Select
             Catch ex As Exception

@@ -212,7 +212,7 @@ Public Class RenameTests
     End Sub
 
     <Fact>
-    Public Sub FolderModeRenamesAndCopiesFolders()
+    Public Sub FolderModeRenamesUndoesAndCopiesFolders()
         Dim source As String = TempFolder(), destination As String = TempFolder()
         Directory.CreateDirectory(source & "one")
         Directory.CreateDirectory(source & "two")
@@ -224,6 +224,8 @@ Public Class RenameTests
         form.buttonstartrename.PerformClick()
         Dim renamed As String() = Directory.GetDirectories(source).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(n) n).ToArray()
         Dim undo As String = Personal_Renamer.My.MySettings.Default.UNDOLIST
+        form.ButtonUndo.PerformClick()
+        Dim undone As Integer = Directory.GetDirectories(source).Count(Function(d) Path.GetFileName(d) = Path.GetFileName(d).ToLower())
         Load(form, source, destination)
         form.CheckBox_filenamelowercase.Checked = True
         form.buttonstartrename.PerformClick()
@@ -231,6 +233,7 @@ Public Class RenameTests
         CloseMain(form)
         Assert.Equal({"ONE", "TWO"}, renamed)
         Assert.Contains("R>" & source & "ONE>" & source & "one", undo)
+        Assert.Equal(1, undone)
         Assert.Equal({"one", "two"}, copied)
         Assert.True(File.Exists(destination & "one/inside.txt"))
         Assert.Equal(2, Directory.GetDirectories(source).Length)
