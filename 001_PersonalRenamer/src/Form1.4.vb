@@ -47,7 +47,7 @@ Partial Public Class Form1
                         Continue For
                     End If
 
-                    Dim childFolder As TreeNode = TNode.Nodes.Add(folder.Substring(folder.LastIndexOf("\"c) + 1))
+                    Dim childFolder As TreeNode = TNode.Nodes.Add(folder.Substring(folder.LastIndexOf(Path.DirectorySeparatorChar) + 1))
                     childFolder.Tag = folder
                     TNode.ImageIndex = 0
                     ' The placeholder child gives the node an expand marker before its own
