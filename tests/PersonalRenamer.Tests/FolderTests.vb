@@ -156,7 +156,13 @@ Public Class FolderTests
     Public Sub ViewTypeImageSizeColumnsAndRowRemovalFollowTheUser()
         Dim folder As String = TempFolder("a.txt", "b.txt", "c.txt", "d.txt")
         Dim form As Form1 = OpenMain()
+        ' As on a first start: no saved settings; the first save is then read back.
+        For Each saved As String In Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(f) f.Contains("PersonalRenamer.Tests"))
+            File.Delete(saved)
+        Next
+        Personal_Renamer.My.MySettings.Default.Reload()
         Enter(form, form.ComboBox_Source_Dir, folder)
+        Personal_Renamer.My.MySettings.Default.Reload()
         form.comboboxlistviewtype.SelectedIndex = 0
         form.combobox_fileimagesize.SelectedIndex = 1
         Dim view As View = form.ListView1.View, imagesize As Drawing.Size = form.ImageListfiles1.ImageSize
