@@ -61,7 +61,8 @@ Partial Public Class Form1
 
         'make sure there are no duplicates in settings.
         If My.Settings.FILTERHISTORY = String.Empty Then
-            newitems = True
+            newitems = False
+            My.Settings.FILTERHISTORY = ComboBox_SourceDir_Wildcard.Text
         Else
             t = Split(My.Settings.FILTERHISTORY, "?")
             For Each s In t

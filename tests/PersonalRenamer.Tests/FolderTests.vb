@@ -84,6 +84,7 @@ Public Class FolderTests
         Assert.Equal(New String() {"3.jpg"}, filtered)
         Assert.Equal(New String() {f2, f3}, history)
         Assert.Equal(New String() {"*.txt", "*.jpg"}, filters)
+        Assert.Equal("*.txt?*.jpg?*.*", Personal_Renamer.My.MySettings.Default.FILTERHISTORY)
         Assert.Equal(New String() {"2.txt"}, picked)
     End Sub
 
