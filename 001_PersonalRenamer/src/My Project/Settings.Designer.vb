@@ -30,14 +30,6 @@ Namespace My
             End Get
         End Property
 
-        ' Mono's Save writes a setting still at its default as an empty value, which then reads back
-        ' as "" (seen: listview1shownheaders "123456" came back empty). Assigning each one writes it.
-        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
-            For Each p As Global.System.Configuration.SettingsProperty In Me.Properties
-                Me(p.Name) = Me(p.Name)
-            Next
-        End Sub
-
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
          Global.System.Configuration.DefaultSettingValueAttribute("")> _
