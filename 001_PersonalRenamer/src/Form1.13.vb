@@ -527,6 +527,7 @@ Partial Public Class Form1
         settingslist.Add("CheckBox_applyfileattributes>" & CheckBox_applyfileattributes.Checked.ToString)
         settingslist.Add("CheckBox_fileattributereadonly>" & CheckBox_fileattributereadonly.Checked.ToString)
         settingslist.Add("CheckBox_fileattributehide>" & CheckBox_fileattributehide.Checked.ToString)
+        settingslist.Add("CheckBox_fileattributesystem>" & CheckBox_fileattributesystem.Checked.ToString)
         ' DateTime.ToString uses the current culture's format, so this text parses back reliably
         ' only under the same culture.
         settingslist.Add("DateTimePicker_filecreated>" & DateTimePicker_filecreated.Value.ToString)
