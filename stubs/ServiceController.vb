@@ -42,6 +42,8 @@ Public Class ServiceController
     End Function
 
     Public Sub Start(ByVal args() As String)
+        ' mono-service refuses to start while the lock file is there, even one left by a service that ended.
+        If ServicePid() = 0 Then IO.File.Delete(LockFile)
         Dim arguments As New List(Of String) From {"/usr/lib/mono/4.5/mono-service.exe", "-d:" & AppDomain.CurrentDomain.BaseDirectory, "-l:" & LockFile, "-n:" & ServiceName, "PRService1.exe"}
         arguments.AddRange(args)
         Dim host As Process = Process.Start(New ProcessStartInfo("mono", String.Join(" ", arguments.Select(AddressOf Quote))) With {.UseShellExecute = False})
@@ -50,10 +52,17 @@ Public Class ServiceController
             If host.HasExited Then Throw New InvalidOperationException("The service " & ServiceName & " ended before it started (exit code " & host.ExitCode & ").")
             Threading.Thread.Sleep(100)
         Loop
+        ' The lock file is written before OnStart runs; a service failing there ends within a second.
+        If host.WaitForExit(2000) Then Throw New InvalidOperationException("The service " & ServiceName & " ended before it started (exit code " & host.ExitCode & ").")
     End Sub
 
+    ''' <summary>
+    ''' Never signals pid 0, which would reach every process in the caller's process group.
+    ''' </summary>
     Private Sub Signal(ByVal name As String)
-        Process.Start("kill", "-" & name & " " & ServicePid()).WaitForExit()
+        Dim pid As Integer = ServicePid()
+        If pid = 0 Then Throw New InvalidOperationException("The service " & ServiceName & " is not running.")
+        Process.Start("kill", "-" & name & " " & pid).WaitForExit()
     End Sub
 
     Public Sub [Stop]()
