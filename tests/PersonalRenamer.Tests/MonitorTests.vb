@@ -31,9 +31,13 @@ Public Class MonitorTests
         If service.Status.ToString() <> "Stopped" Then service.Stop()
         Assert.True(WaitUntil(Function() service.Status.ToString() = "Stopped"))
         F2.Close()
-        F2.Dispose()
+        ' Form2's Disposed handler (through Form1.stopmonitor) and Form1's VisibleChanged each make a new
+        ' default Form2; unhooked for the last ones so that no form is left undisposed.
+        Dim last As Form2 = F2()
+        RemoveHandler last.Disposed, CType([Delegate].CreateDelegate(GetType(EventHandler), last, "Form2_Disposed"), EventHandler)
+        last.Dispose()
+        RemoveHandler form.VisibleChanged, CType([Delegate].CreateDelegate(GetType(EventHandler), form, "Form1_VisibleChanged"), EventHandler)
         CloseMain(form)
-        F2.Dispose()
     End Sub
 
     Private Function WaitUntil(ByVal condition As Func(Of Boolean)) As Boolean
