@@ -14,12 +14,13 @@ Public Class ServiceController
     End Property
 
     ''' <summary>
-    ''' The pid in the lock file while that process lives, else 0.
+    ''' The pid in the lock file while that process lives and is the service started on that lock file
+    ''' (a pid left in a stale lock may since belong to another program), else 0.
     ''' </summary>
     Private Function ServicePid() As Integer
         Try
             Dim pid As Integer = CInt(IO.File.ReadAllText(LockFile).Trim())
-            If Not Process.GetProcessById(pid).HasExited Then Return pid
+            If Not Process.GetProcessById(pid).HasExited And IO.File.ReadAllText("/proc/" & pid & "/cmdline").Contains("-l:" & LockFile) Then Return pid
         Catch ex As Exception
         End Try
         Return 0
