@@ -125,7 +125,7 @@ Public Class FileOptionsTests
         form.ComboBox_SourceDir_Wildcard.Text = "*.txt"
         form.CheckBox_filenameuppercase.Checked = True
         form.TextBox_End_String.Text = "_end"
-        form.ListBox_Replacechars1.Items.Add("a>b")
+        form.ListBox_Replacechars1.Items.Add("a | b")
         Answer = DialogResult.Yes
         Dim picking As Timer = Picker(form.SaveFileDialog1, settingsfile)
         form.SaveCurrentSettingsToolStripMenuItem.PerformClick()
@@ -144,7 +144,7 @@ Public Class FileOptionsTests
         Run(form, "loadallrenamsettings", folder & "bad.ini")
         Run(form, "loadallrenamsettings", folder & "none.ini")
         CloseMain(form)
-        Assert.Equal({folder, "*.txt", "True", "_end", "a>b", "a.txt"}, loaded)
+        Assert.Equal({folder, "*.txt", "True", "_end", "a | b", "a.txt"}, loaded)
         Assert.Contains(settingsfile & vbCr & "Has been successfuly saved.", Messages)
         Assert.Contains(Messages, Function(m) m.StartsWith("File Format is incorrect"))
         Assert.Contains("File not found." & vbCr & folder & "none.ini", Messages)

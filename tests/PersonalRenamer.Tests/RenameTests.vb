@@ -135,12 +135,12 @@ Public Class RenameTests
     End Sub
 
     <Fact>
-    Public Sub StartRenamesInPlaceAndWritesUndoEntries()
+    Public Sub StartRenamesInPlaceWithNoDestinationChosenAndWritesUndoEntries()
         Dim folder As String = TempFolder("one.txt", "two.txt")
         Dim form As Form1 = OpenMain()
-        Load(form, folder)
+        Load(form, folder, "")
         form.CheckBox_filenameuppercase.Checked = True
-        Dim startenabled As Boolean = form.buttonstartrename.Enabled
+        Dim startenabled As Boolean = form.buttonstartrename.Enabled And form.ComboBox_Destination_dir.Text = folder
         form.buttonstartrename.PerformClick()
         Dim undo As String = Personal_Renamer.My.MySettings.Default.UNDOLIST
         Dim log As String = String.Join("|", form.ListBox_log.Items.Cast(Of String))

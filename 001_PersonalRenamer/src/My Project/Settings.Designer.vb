@@ -285,7 +285,7 @@ Namespace My
         End Property
         <Global.System.Configuration.UserScopedSettingAttribute(), _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("Same as source directory")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("")> _
         Public Property copysourcedirtextstring() As String
             Get
                 Return CType(Me("copysourcedirtextstring"), String)
