@@ -90,6 +90,8 @@ Partial Public Class Form1
                 ElseIf aresourceanddestinationequal() Then
                     buttoncopyormove.Visible = False
                 End If
+                ' Mono raises no VisibleChanged for this change, so the destination box is fitted here.
+                MenuStrip4_SizeChanged(buttoncopyormove, EventArgs.Empty)
                 StatusLabel.Image = Nothing
                 ListView2.Items.Clear()
                 Listview2status.Text = "0 Items."

@@ -158,7 +158,7 @@ Public Class RenameTests
         Dim form As Form1 = OpenMain()
         Load(form, source, destination)
         form.CheckBox_filenameuppercase.Checked = True
-        Dim copyshown As Boolean = form.buttoncopyormove.Visible
+        Dim copyshown As Boolean = form.buttoncopyormove.Visible And form.buttoncopyormove.Bounds.Right <= form.ComboBox_Destination_dir.Bounds.Left
         form.buttonstartrename.PerformClick()
         Dim copied As String() = Directory.GetFiles(destination).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n).ToArray()
         Dim copyundo As String = Personal_Renamer.My.MySettings.Default.UNDOLIST
