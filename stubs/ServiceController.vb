@@ -49,12 +49,11 @@ Public Class ServiceController
         arguments.AddRange(args)
         Dim host As Process = Process.Start(New ProcessStartInfo("mono", String.Join(" ", arguments.Select(AddressOf Quote))) With {.UseShellExecute = False})
         paused = False
-        Do Until ServicePid() <> 0
-            If host.HasExited Then Throw New InvalidOperationException("The service " & ServiceName & " ended before it started (exit code " & host.ExitCode & ").")
+        Do Until ServicePid() <> 0 Or host.HasExited
             Threading.Thread.Sleep(100)
         Loop
         ' The lock file is written before OnStart runs; a service failing there ends within a second.
-        If host.WaitForExit(2000) Then Throw New InvalidOperationException("The service " & ServiceName & " ended before it started (exit code " & host.ExitCode & ").")
+        If host.HasExited OrElse host.WaitForExit(2000) Then Throw New InvalidOperationException("The service " & ServiceName & " ended before it started (exit code " & host.ExitCode & ").")
     End Sub
 
     ''' <summary>
