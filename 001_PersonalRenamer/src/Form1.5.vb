@@ -325,9 +325,10 @@ Partial Public Class Form1
                     Next
 
 
-                    ' Both kinds of drop repopulate the list. A file drop sets usefilesinlistview1
-                    ' again just before doing so.
+                    ' Both kinds of drop repopulate the list. A folder drop lists all its files; a
+                    ' file drop sets usefilesinlistview1 again just before doing so.
                     If dtype = True Then
+                        usefilesinlistview1 = False
                         Populate_listbox1()
                     Else
                         usefilesinlistview1 = True

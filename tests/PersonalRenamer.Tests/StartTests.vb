@@ -50,9 +50,13 @@ Public Class StartTests
         Run(form, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
         Dim source As String = form.ComboBox_Source_Dir.Text
         Dim listed As String() = form.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(n) n).ToArray()
+        Dim other As String = TempFolder("d.txt", "e.txt")
+        Run(form, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {other.TrimEnd("/"c)}), 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
+        Dim dropped As String() = form.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(n) n).ToArray()
         CloseMain(form)
         Assert.Equal(folder, source)
         Assert.Equal(New String() {"a.txt", "b.txt"}, listed)
+        Assert.Equal(New String() {"d.txt", "e.txt"}, dropped)
     End Sub
 
     <Fact>
