@@ -302,6 +302,7 @@ Public Class Form3
             ' "C:\cfg\". Only that folder has to exist, so the file itself may not be there yet.
             If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
                 My.Settings.loadsettingsfileatstartup = True
+                My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
 
             Else
                 CheckBox_loadsettingsfileatstartup.Checked = False
@@ -332,6 +333,7 @@ Public Class Form3
             'check txt box directory exists.
             If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
                 My.Settings.savesettingstofileonshutdown = True
+                My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
             Else
                 MsgBox("The directory in file textbox does not exist.")
                 CheckBox_savesettinstofileatshutdown.Checked = False

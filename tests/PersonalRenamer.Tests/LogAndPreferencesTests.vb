@@ -99,10 +99,9 @@ Public Class LogAndPreferencesTests
         Dim history As String = Personal_Renamer.My.MySettings.Default.SDHISTORY & form.ComboBox_Source_Dir.Items.Count
         prefs.CheckBox_loadsettingsfileatstartup.Checked = True
         Dim refused As Boolean = Not prefs.CheckBox_loadsettingsfileatstartup.Checked
-        AnswerFileDialog(form.SaveFileDialog1, folder & "my.ini")
-        Run(prefs, "Button_browsesettingsfileatstartup_Click", Nothing, EventArgs.Empty)
-        prefs.CheckBox_loadsettingsfileatstartup.Checked = True
+        prefs.TextBox_loadsettingsfileatstartup.Text = folder & "my.ini"
         prefs.CheckBox_savesettinstofileatshutdown.Checked = True
+        prefs.CheckBox_loadsettingsfileatstartup.Checked = True
         Dim s As Personal_Renamer.My.MySettings = Personal_Renamer.My.MySettings.Default
         Dim settingsfile As String() = {s.settingsfiletoloadatstartup, s.loadsettingsfileatstartup, s.savesettingstofileonshutdown}
         s.showfilelistgridlines = True
