@@ -280,9 +280,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ListView1_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView1.AfterLabelEdit
-        ' e.Label is Nothing when the edit ends without a change. VB's = treats Nothing as an
-        ' empty string, so both tests are the same, and only a non-empty new name gets through.
-        If Not e.Label = Nothing Or Not e.Label = String.Empty Then
+        ' e.Label is Nothing when the edit ends without a change (under Mono it is the unchanged
+        ' text). VB's = treats Nothing as an empty string, so the first two tests are the same, and
+        ' only a non-empty, changed name gets through.
+        If (Not e.Label = Nothing Or Not e.Label = String.Empty) And Not e.Label = sender.Items(e.Item).Text Then
             If My.Settings.FILEMODE Then
                 ' The folder text is joined to the name with no separator added, so
                 ' ComboBox_Source_Dir.Text has to end with a backslash for these paths to be

@@ -83,7 +83,9 @@ Partial Public Class Form1
     ' CONTEXTMENU STRIP UNDO CLICKED
     Private Sub ContextMenuStripUNDO_ItemClicked(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ContextMenuStripUNDO.ItemClicked
         ' The text after the single "-" in "UNDOITEM-n" is the index of the entry to reverse in
-        ' the "?"-separated list.
+        ' the "?"-separated list. The menu is closed first, so the next undo is chosen from a menu
+        ' built afresh.
+        ContextMenuStripUNDO.Close()
         UNDOARENAME(CInt(Convert.ToSingle(Split(e.ClickedItem.Name, "-")(1))))
     End Sub
 

@@ -75,6 +75,8 @@ Public Class QuickRenameTests
         Run(form, "ListView1_AfterLabelEdit", form.ListView1, e)
         Dim clash As New LabelEditEventArgs(item.Index, "other.txt")
         Run(form, "ListView1_AfterLabelEdit", form.ListView1, clash)
+        Dim unchanged As New LabelEditEventArgs(item.Index, "new.txt")
+        Run(form, "ListView1_AfterLabelEdit", form.ListView1, unchanged)
         Dim undo As String = Personal_Renamer.My.MySettings.Default.UNDOLIST
         CloseMain(form)
         Assert.False(e.CancelEdit)
@@ -83,6 +85,8 @@ Public Class QuickRenameTests
         Assert.StartsWith("R>" & folder & "new.txt>" & folder & "old.txt", undo)
         Assert.True(clash.CancelEdit)
         Assert.Contains("File ""other.txt"" Already Exists", Messages)
+        Assert.True(unchanged.CancelEdit)
+        Assert.DoesNotContain("File ""new.txt"" Already Exists", Messages)
     End Sub
 
     <Fact>
@@ -98,11 +102,14 @@ Public Class QuickRenameTests
         Assert.Equal({"a1.txt", "b.txt"}, Names(folder))
         form.MenuUndo.PerformClick()
         Dim entries As String() = form.ContextMenuStripUNDO.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray()
+        Dim shown As Boolean = form.ContextMenuStripUNDO.Visible
         Run(form, "ContextMenuStripUNDO_ItemClicked", form.ContextMenuStripUNDO, New ToolStripItemClickedEventArgs(form.ContextMenuStripUNDO.Items(0)))
+        Dim closed As Boolean = shown And Not form.ContextMenuStripUNDO.Visible
         Dim enabled As Boolean = form.ButtonUndo.Enabled
         CloseMain(form)
         Assert.Equal({"Renamed: a.txt to a1.txt"}, entries)
         Assert.Equal({"a.txt", "b.txt"}, Names(folder))
+        Assert.True(closed)
         Assert.False(enabled)
     End Sub
 
