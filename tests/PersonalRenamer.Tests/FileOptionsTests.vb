@@ -20,11 +20,16 @@ Public Class FileOptionsTests
         Return Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(n) n).ToArray()
     End Function
 
+    ' Whether the last input box's prompt label had room for the whole prompt, wrapped.
+    Private wholeprompt As Boolean
+
     ' Answers the VB InputBox (a plain Form with a TextBox) with the given text.
     Private Function Typer(ByVal text As String) As Timer
         Dim t As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler t.Tick, Sub()
                                For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType() Is GetType(Form)).ToArray()
+                                   Dim prompt As Label = box.Controls.OfType(Of Label)().First()
+                                   wholeprompt = prompt.Height >= TextRenderer.MeasureText(prompt.Text, prompt.Font, New Drawing.Size(prompt.Width, 0), TextFormatFlags.WordBreak).Height
                                    box.Controls.OfType(Of TextBox)().First().Text = text
                                    box.DialogResult = DialogResult.OK
                                Next
@@ -100,7 +105,7 @@ Public Class FileOptionsTests
         Dim form As Form1 = OpenOn(folder, "a.txt", "b.txt")
         Dim typing As Timer = Typer("no")
         form.DeleteSelectedFilesFromMyComputerToolStripMenuItem.PerformClick()
-        Dim kept As Integer = Names(folder).Length
+        Dim kept As Integer = Names(folder).Length, whole As Boolean = wholeprompt
         typing.Dispose()
         typing = Typer("delete")
         form.DeleteSelectedFilesFromMyComputerToolStripMenuItem.PerformClick()
@@ -112,6 +117,7 @@ Public Class FileOptionsTests
         Selecting(form, "c.txt")
         form.DeleteSelectedFilesFromMyComputerToolStripMenuItem.PerformClick()
         CloseMain(form)
+        Assert.True(whole)
         Assert.Equal(3, kept)
         Assert.Equal({"c.txt"}, listed)
         Assert.Empty(Names(folder))

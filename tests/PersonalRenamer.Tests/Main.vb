@@ -18,7 +18,11 @@ Module Main
     End Sub
 
     Function OpenMain(Optional ByVal keepsettings As Boolean = False) As Form1
-        If Not keepsettings Then Personal_Renamer.My.MySettings.Default.Reset()
+        If Not keepsettings Then
+            ' Under Mono, Reset resets only settings already read from the user's file, so one is read first.
+            Dim loaded As Object = Personal_Renamer.My.MySettings.Default("IMANEXPERT")
+            Personal_Renamer.My.MySettings.Default.Reset()
+        End If
         Answer = DialogResult.OK
         Messages.Clear()
         answerer = New Timer With {.Interval = 200, .Enabled = True}
