@@ -79,8 +79,16 @@ Public Class ServiceController
         paused = False
     End Sub
 
-    Public Sub WaitForStatus(ByVal desiredStatus As System.ServiceProcess.ServiceControllerStatus)
+    ''' <summary>
+    ''' The status is read afresh on every call, so there is nothing to refresh.
+    ''' </summary>
+    Public Sub Refresh()
+    End Sub
+
+    Public Sub WaitForStatus(ByVal desiredStatus As System.ServiceProcess.ServiceControllerStatus, ByVal timeout As TimeSpan)
+        Dim waited As Stopwatch = Stopwatch.StartNew()
         Do Until Status = desiredStatus
+            If waited.Elapsed > timeout Then Throw New System.ServiceProcess.TimeoutException("The service " & ServiceName & " did not reach " & desiredStatus.ToString() & " in time.")
             Threading.Thread.Sleep(100)
         Loop
     End Sub

@@ -184,15 +184,15 @@ Partial Public Class Form1
                                         addedentry.SubItems.Add(ListView1.Items(addedentry.Index).SubItems(colm.Index).Text)
                                     Case "Created"
                                         If CheckBox_filecreateddate.Checked = True Then
-                                            ' A planned date replaces the source value, written as
-                                            ' universal time through CStr.
-                                            addedentry.SubItems.Add(CStr(DateTimePicker_filecreated.Value.ToUniversalTime))
+                                            ' A planned date replaces the source value, in local
+                                            ' time like the source list.
+                                            addedentry.SubItems.Add(CStr(DateTimePicker_filecreated.Value.ToString))
                                         Else
                                             addedentry.SubItems.Add(ListView1.Items(addedentry.Index).SubItems(colm.Index).Text)
                                         End If
                                     Case "Modified"
                                         If CheckBox_filemodifieddate.Checked = True Then
-                                            addedentry.SubItems.Add(CStr(DateTimePicker_filemodified.Value.ToUniversalTime))
+                                            addedentry.SubItems.Add(CStr(DateTimePicker_filemodified.Value.ToString))
                                         Else
                                             addedentry.SubItems.Add(ListView1.Items(addedentry.Index).SubItems(colm.Index).Text)
                                         End If
@@ -344,7 +344,8 @@ Partial Public Class Form1
 
         If errordependent = False Then
             EnableRenameStart()
-        Else
+        ElseIf statusmessage <> String.Empty Then
+            ' A missing folder alone keeps its own message from above.
             DisableRenameStart(statusmessage)
         End If
         ' Checked last, so invalid characters keep Start disabled whatever the name tests found.

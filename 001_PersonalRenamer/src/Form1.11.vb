@@ -185,7 +185,8 @@ Partial Public Class Form1
                     Me.treeviewstatuslabel.Text = "0 Files found"
                 End If
             Catch ex As Exception
-
+                ' The label tells why, rather than keeping the last folder's count.
+                Me.treeviewstatuslabel.Text = ex.Message
             End Try
 
             ' If either listing failed, the Count calls below throw, and this Catch leaves the

@@ -318,13 +318,10 @@ checknewname:
     Private Sub Button_removereplacementchars_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_removereplacementchars.Click
         Dim madechanges As Boolean = False
         If ListBox_Replacechars1.SelectedItems.Count > 0 Then
-            ' Removing an item shifts the indices after it. The outer loop therefore repeats until
-            ' no index remains selected.
+            ' Removing an item shifts the indices after it, so the last selected one goes first and
+            ' the loop repeats until no index remains selected.
             While ListBox_Replacechars1.SelectedIndices.Count > 0
-                For Each item In ListBox_Replacechars1.SelectedIndices
-                    ListBox_Replacechars1.Items.RemoveAt(item)
-                    Exit For
-                Next
+                ListBox_Replacechars1.Items.RemoveAt(ListBox_Replacechars1.SelectedIndices(ListBox_Replacechars1.SelectedIndices.Count - 1))
             End While
             madechanges = True
         End If
@@ -336,10 +333,7 @@ checknewname:
         Dim madechanges As Boolean = False
         If ListBox_replacementextensions.SelectedItems.Count > 0 Then
             While ListBox_replacementextensions.SelectedIndices.Count > 0
-                For Each item In ListBox_replacementextensions.SelectedIndices
-                    ListBox_replacementextensions.Items.RemoveAt(item)
-                    Exit For
-                Next
+                ListBox_replacementextensions.Items.RemoveAt(ListBox_replacementextensions.SelectedIndices(ListBox_replacementextensions.SelectedIndices.Count - 1))
             End While
             madechanges = True
         End If
@@ -531,12 +525,12 @@ checknewname:
         Populate_listbox2()
     End Sub
     Private Sub buttonexploresourcedir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonexploresourcedir.Click, ExploreSourceDirectoryToolStripMenuItem.Click
-        If ComboBox_Source_Dir.Text <> String.Empty Or ComboBox_Source_Dir.Text = Nothing Then
+        If ComboBox_Source_Dir.Text <> String.Empty Then
             Open_Explorer(ComboBox_Source_Dir.Text)
         End If
     End Sub
     Private Sub buttonexploredestinationdir2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExploreDestinationDirectoryToolStripMenuItem1.Click, buttonexploredestinationdir2.Click
-        If ComboBox_Destination_dir.Text <> String.Empty Or ComboBox_Destination_dir.Text = Nothing Then
+        If ComboBox_Destination_dir.Text <> String.Empty Then
             Open_Explorer(ComboBox_Destination_dir.Text)
         End If
     End Sub

@@ -310,9 +310,9 @@ Partial Public Class Form1
     Private Sub button_sourcedirup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_sourcedirup.Click
         Dim textboxstring As String
         ' A drive root such as "C:\" has 3 characters, so the length check stops before Parent
-        ' would return Nothing at a root. For example, "C:\ab" (5) moves up to "C:\", and then the
+        ' would return Nothing at a root. For example, "C:\a" (4) moves up to "C:\", and then the
         ' button does nothing.
-        If ComboBox_Source_Dir.Text <> String.Empty And Len(ComboBox_Source_Dir.Text) > 4 Then
+        If ComboBox_Source_Dir.Text <> String.Empty And Len(ComboBox_Source_Dir.Text) > 3 Then
             textboxstring = ComboBox_Source_Dir.Text
             Dim info = My.Computer.FileSystem.GetDirectoryInfo(textboxstring)
             ComboBox_Source_Dir.Text = info.Parent.FullName
@@ -327,7 +327,7 @@ Partial Public Class Form1
         Dim textboxstring As String
         ' The placeholder text stored in My.Settings.copysourcedirtextstring is not a path, so it
         ' is never walked up.
-        If ComboBox_Destination_dir.Text <> String.Empty And Len(ComboBox_Destination_dir.Text) > 4 And ComboBox_Destination_dir.Text <> My.Settings.copysourcedirtextstring Then
+        If ComboBox_Destination_dir.Text <> String.Empty And Len(ComboBox_Destination_dir.Text) > 3 And ComboBox_Destination_dir.Text <> My.Settings.copysourcedirtextstring Then
             textboxstring = ComboBox_Destination_dir.Text
             Dim info = My.Computer.FileSystem.GetDirectoryInfo(textboxstring)
             ComboBox_Destination_dir.Text = info.Parent.FullName
@@ -441,7 +441,7 @@ Partial Public Class Form1
         settingslist.Add("TIMER>" & Form2.NumericUpDown_ServiceTick.Value * 1000)
 
         'service log file, only when logging is on and its folder exists
-        If Form2.TextBox_servicelogfile.Text <> String.Empty And My.Computer.FileSystem.DirectoryExists(Replace(Form2.TextBox_servicelogfile.Text, My.Computer.FileSystem.GetName(Form2.TextBox_servicelogfile.Text), "")) And Form2.CheckBox_logservicemontitor.Checked And Form2.TextBox_servicelogfile.Text <> String.Empty Then
+        If Form2.TextBox_servicelogfile.Text <> String.Empty And My.Computer.FileSystem.DirectoryExists(Microsoft.VisualBasic.Left(Form2.TextBox_servicelogfile.Text, Len(Form2.TextBox_servicelogfile.Text) - Len(My.Computer.FileSystem.GetName(Form2.TextBox_servicelogfile.Text)))) And Form2.CheckBox_logservicemontitor.Checked And Form2.TextBox_servicelogfile.Text <> String.Empty Then
             settingslist.Add("LOGFILE>" & Form2.TextBox_servicelogfile.Text)
         Else
             ' A single space is written rather than nothing, so the LOGFILE key is always present,

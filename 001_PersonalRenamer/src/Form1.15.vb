@@ -17,10 +17,11 @@ Partial Public Class Form1
     Private Sub loadallrenamsettings(ByVal filenametoopen As String)
         Dim thesourcedir1 As String
         Dim tempstr2 As New List(Of String)
+        Dim temp0 As Object = Nothing
 
         ' From here on, any runtime error jumps to endsub1. Examples are a matched key whose line
         ' has no "=", or a value a control rejects. Settings applied before the error stay
-        ' applied, and the lines after it are not loaded.
+        ' applied, the lines after it are not loaded, and the error is shown.
         On Error GoTo endsub1
         If My.Computer.FileSystem.FileExists(filenametoopen) Then
             ListView1.Items.Clear()
@@ -33,12 +34,12 @@ Partial Public Class Form1
             ComboBox_Source_Dir.Text = String.Empty
             ComboBox_Destination_dir.Text = String.Empty
             ' Held as Object, so ReadLine and Close are bound at run time. ReadLine returns
-            ' Nothing at end of file.
-            Dim temp0 As Object = My.Computer.FileSystem.OpenTextFileReader(filenametoopen)
+            ' Nothing at end of file, which ends each search loop below.
+            temp0 = My.Computer.FileSystem.OpenTextFileReader(filenametoopen)
             Dim temp1 As Object = temp0.readline
             If temp1 Like "*PRSAVEDATA*" Then
                 'To Read a section
-                While temp1 Like "*Filter*" = False
+                While temp1 Like "*Filter*" = False And temp1 IsNot Nothing
                     temp1 = temp0.readline
                 End While
                 ' The FText line must directly follow the Filter header. Otherwise the filter box,
@@ -49,7 +50,7 @@ Partial Public Class Form1
                     ' filter containing "=" is cut short.
                     ComboBox_SourceDir_Wildcard.Text = Split(temp1, "=")(1)
                 End If
-                While Not temp1 Like "*Source Dir*"
+                While Not temp1 Like "*Source Dir*" And temp1 IsNot Nothing
                     temp1 = temp0.readline
                 End While
                 'Get the source directory
@@ -59,7 +60,7 @@ Partial Public Class Form1
                 ' list is known, in one of the three branches below.
                 usefilesinlistview1 = True
                 ComboBox_Source_Dir.Text = thesourcedir1
-                While temp1 Like "*Destination Dir*" = False
+                While temp1 Like "*Destination Dir*" = False And temp1 IsNot Nothing
                     ' The first pass tests the Source Dir value line itself, then each file line
                     ' up to the Destination Dir header. The name before "=" is joined to the
                     ' source folder with no separator, so the folder must end in a backslash:
@@ -110,7 +111,7 @@ Partial Public Class Form1
                     ' first "=". Unknown keys are skipped, so these lines may come in any order.
                     ' Section marker lines hold no "=", so the whole line is the key.
                     Dim tempvariable As Object = Split(temp1, "=")(0)
-                    While temp1 Like "*EndForm1*" = False
+                    While temp1 Like "*EndForm1*" = False And temp1 IsNot Nothing
                         Select Case tempvariable
                             Case "CheckBox_filenamelowercase"
                                 ' Only a value equal to "True" checks the box; any other value
@@ -342,8 +343,8 @@ Partial Public Class Form1
                                     CheckBox_filemodifieddate.Checked = False
                                 End If
                         End Select
-                        ' The key is recomputed for every new line. The loop ends only at a line
-                        ' containing "EndForm1".
+                        ' The key is recomputed for every new line. The loop ends at a line
+                        ' containing "EndForm1", or at the end of the file.
                         temp1 = temp0.readline
                         tempvariable = Split(temp1, "=")(0)
                     End While
@@ -362,9 +363,11 @@ Partial Public Class Form1
             MsgBox("File not found." & vbCr & filenametoopen, MsgBoxStyle.Critical)
         End If
 ' Both labels mark the same cleanup block. It is reached on success, on a missing file, on a bad
-' header and through On Error.
+' header and through On Error, which closes the file and tells the user.
 endsub1:
 messiness:
+        If temp0 IsNot Nothing Then temp0.close()
+        If Err.Number <> 0 Then MsgBox("File Format is incorrect Renamer Cannot read this file." & vbCr & filenametoopen & vbCr & Err.Description, MsgBoxStyle.Critical)
         autopopulatelistbox2 = True
         If ListView1.Items.Count < 0 Then
             Populate_listbox1()

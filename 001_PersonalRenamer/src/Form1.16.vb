@@ -48,15 +48,13 @@ Partial Public Class Form1
             Dim newUNDOLIST As String
             Dim UNDOLIST() As String
             UNDOLIST = Split(My.Settings.UNDOLIST, "?")
-            ' The new entry is put in front of the existing ones only if the list does not already
-            ' hold this exact entry and holds fewer than 21 entries. Otherwise the whole history
-            ' is replaced by this single entry. For example, "R>b>a" plus a copy from c to d gives
-            ' "C>d>c?R>b>a".
-            If UNDOLIST.Contains(Typeofrename & ">" & destinationstring & ">" & sourcestring) = False And UNDOLIST.Count >= 1 And UNDOLIST.Count < 21 Then
+            ' The new entry is put in front of the newest 20 others; an older copy of the same entry
+            ' is dropped. For example, "R>b>a" plus a copy from c to d gives "C>d>c?R>b>a".
+            If UNDOLIST.Count >= 1 Then
                 ' The destination goes before the source, so when the entry is split on ">", field
                 ' 1 is the new path and field 2 is the original.
                 newUNDOLIST = Typeofrename & ">" & destinationstring & ">" & sourcestring
-                For Each item In UNDOLIST
+                For Each item In UNDOLIST.Where(Function(u) u <> Typeofrename & ">" & destinationstring & ">" & sourcestring).Take(20)
                     newUNDOLIST = newUNDOLIST & "?" & item
                 Next
             Else
@@ -495,7 +493,8 @@ Partial Public Class Form1
             If My.Settings.IMANEXPERT = True Then
                 If MsgBox(msg, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     Try
-                        For Each childnode In curnode.Nodes
+                        ' A copy of the collection is walked, as removing changes the collection itself.
+                        For Each childnode In curnode.Nodes.Cast(Of TreeNode).ToArray()
                             childnode.Remove()
                         Next
                         ' The tree node is removed only after the directory delete succeeds. If
@@ -512,7 +511,8 @@ Partial Public Class Form1
                 ' "xDELETEx" both confirm. Cancel returns an empty string, which does not match.
                 If UCase(InputBox(msg, "Confirm Folder Delete!")) Like "*DELETE*" Then
                     Try
-                        For Each childnode In curnode.Nodes
+                        ' A copy of the collection is walked, as removing changes the collection itself.
+                        For Each childnode In curnode.Nodes.Cast(Of TreeNode).ToArray()
                             childnode.Remove()
                         Next
                         My.Computer.FileSystem.DeleteDirectory(somePath, FileIO.DeleteDirectoryOption.DeleteAllContents)

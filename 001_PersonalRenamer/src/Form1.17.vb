@@ -95,10 +95,10 @@ Partial Public Class Form1
                     My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & fname & "_RENAME_ERROR_" & fext, LCase(itm.text))
                     ' Runs only when both renames succeed. If the second rename fails, the file
                     ' keeps the "_RENAME_ERROR_" name on disk while the list item keeps its old
-                    ' text, and the empty Catch reports nothing.
+                    ' text, and the Catch shows the error.
                     itm.text = LCase(itm.text)
                 Catch ex1 As Exception
-
+                    MsgBox(ex1.Message)
                 End Try
             Next
         End If
@@ -121,10 +121,10 @@ Partial Public Class Form1
                     '''' Change to uppercase
                     My.Computer.FileSystem.RenameFile(ComboBox_Source_Dir.Text & fname & "_RENAME_ERROR_" & fext, UCase(itm.text))
                     ' Runs only when both renames succeed. A failed second rename leaves the
-                    ' intermediate name on disk and the item text unchanged, with no message.
+                    ' intermediate name on disk and the item text unchanged, and shows the error.
                     itm.text = UCase(itm.text)
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
             Next
         End If

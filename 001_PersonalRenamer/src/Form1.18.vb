@@ -62,8 +62,8 @@ Partial Public Class Form1
         If Form2.ServiceController1.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
             Try
                 Form2.ServiceController1.Stop()
-                ' With no timeout, this blocks the UI thread until the service reports Stopped.
-                Form2.ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
+                ' Waits at most 30 seconds for the service to report Stopped; a timeout is reported below.
+                Form2.ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
             Catch ex As Exception
                 MsgBox("Could not stop the Personal Renamer Monitor service. Probably Because its already stopped.")
             End Try

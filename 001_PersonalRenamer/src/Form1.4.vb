@@ -78,7 +78,7 @@ Partial Public Class Form1
         Return (False)
     End Function
 
-    Public Function rint(ByVal intt As Integer) As Integer
+    Public Function rint(ByVal intt As Integer) As String
         'random integer 
         Dim ran As Random
         Dim random() As Byte
@@ -107,21 +107,23 @@ Partial Public Class Form1
         qq = rint(6)
         While Len(stringitem) <> inttt
 
-            ' Characters 3 and 4 of the six digits are read as a number, and values above 26 are
-            ' redrawn so that adding 64 lands on a letter, with 1 giving A and 26 giving Z.
-            While Mid(qq, 3, 2) > 26
+            ' Characters 3 and 4 of the six digits are read as a number, and values outside 1 to
+            ' 26 are redrawn so that adding 64 lands on a letter, with 1 giving A and 26 giving Z.
+            While Mid(qq, 3, 2) > 26 Or Mid(qq, 3, 2) < 1
                 qq = rint(6)
             End While
 
 
             stringitem = stringitem & Chr(Mid(qq, 3, 2) + 64)
+            ' Fresh digits for the next character.
+            qq = rint(6)
 
 
         End While
         Return (stringitem.ToString)
     End Function
 
-    Public Function rstr(ByVal intt As Integer) As Integer
+    Public Function rstr(ByVal intt As Integer) As String
         Dim wordold As Object
         Dim wordnew As Object = ""
         If intt > 0 Then
@@ -150,8 +152,7 @@ Partial Public Class Form1
     Private Function remove_all_letters(ByVal string_in As String)
         'removes letters
         If Not string_in = String.Empty Then
-            ' The comma inside the class means commas are removed as well as letters.
-            Return Regex.Replace(string_in, "[A-Z,a-z]", "")
+            Return Regex.Replace(string_in, "[A-Za-z]", "")
         Else
             Return ""
         End If
@@ -169,9 +170,8 @@ Partial Public Class Form1
     Private Function remove_all_symbols(ByVal string_in As String)
         'removes non letters non numbers non spaces
         If Not string_in = String.Empty Then
-            ' Because the commas and carets sit inside the negated class, commas and carets are
-            ' kept along with letters, digits and spaces.
-            Return Regex.Replace(string_in, "[^A-Z,^a-z,^0-9,^ ]", "")
+            ' Only letters, digits and spaces are kept.
+            Return Regex.Replace(string_in, "[^A-Za-z0-9 ]", "")
         Else
             Return ""
         End If
@@ -199,7 +199,7 @@ Partial Public Class Form1
         ' example, C:\a.txt passes with the colon at 2, the backslash at 3 and the dot at 5.
         If InStr(pathname, ":", CompareMethod.Text) > 0 And InStr(pathname, "\", CompareMethod.Text) > 1 And InStr(pathname, ".", CompareMethod.Text) > 4 Then
             ' The directory keeps its trailing backslash, so C:\dir\a.txt gives C:\dir\ and a.txt.
-            cpath.Add(Replace(pathname, My.Computer.FileSystem.GetName(pathname), ""))
+            cpath.Add(Microsoft.VisualBasic.Left(pathname, Len(pathname) - Len(My.Computer.FileSystem.GetName(pathname))))
             cpath.Add(My.Computer.FileSystem.GetName(pathname))
             ' Returns Nothing unless the directory exists and the name contains a dot.
             If My.Computer.FileSystem.DirectoryExists(cpath(0)) And cpath(1) Like "*.*" Then
@@ -452,7 +452,7 @@ Partial Public Class Form1
         If My.Settings.MAINTAINLOGFILE = True And Not filename = String.Empty Then
             ' Nothing is written, and no message is shown, when the log folder is missing.
             ' logitems shows a message in that case.
-            If My.Computer.FileSystem.DirectoryExists(Replace(filename, My.Computer.FileSystem.GetName(filename), "")) Then
+            If My.Computer.FileSystem.DirectoryExists(Microsoft.VisualBasic.Left(filename, Len(filename) - Len(My.Computer.FileSystem.GetName(filename)))) Then
                 Dim prestring As String = ""
                 Dim sw As Object
                 ' The header line and the divider are written only when the log file is new, and
@@ -482,8 +482,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub logitems(ByVal stringlist As List(Of String), ByVal filename As String)
-        If My.Settings.MAINTAINLOGFILE = True And Not filename = String.Empty Then
-            If My.Computer.FileSystem.DirectoryExists(Replace(filename, My.Computer.FileSystem.GetName(filename), "")) Then
+        If Not filename = String.Empty Then
+            If My.Computer.FileSystem.DirectoryExists(Microsoft.VisualBasic.Left(filename, Len(filename) - Len(My.Computer.FileSystem.GetName(filename)))) Then
                 Dim prestring As String = ""
                 Dim sw As Object
                 If My.Computer.FileSystem.FileExists(filename) Then
@@ -507,7 +507,7 @@ Partial Public Class Form1
                 Next
                 sw.close()
             Else
-                MsgBox("Directory for log file does not exist:" & vbNewLine & Replace(filename, My.Computer.FileSystem.GetName(filename), ""), , "Directory Error")
+                MsgBox("Directory for log file does not exist:" & vbNewLine & Microsoft.VisualBasic.Left(filename, Len(filename) - Len(My.Computer.FileSystem.GetName(filename))), , "Directory Error")
             End If
         End If
 
@@ -529,7 +529,7 @@ Partial Public Class Form1
                 For Each itemlog In ListBox_log.Items
                     stringlist.Add(CStr(itemlog))
                 Next
-                ' Writing still depends on MAINTAINLOGFILE being on.
+                ' Written whether or not MAINTAINLOGFILE is on: the user asked for this file.
                 logitems(stringlist, textretrieved)
             End If
         End If

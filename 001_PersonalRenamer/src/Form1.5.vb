@@ -179,8 +179,9 @@ Partial Public Class Form1
 
         'load from settings, the current view options listed by numbers like '0345678'
         Dim tempstring As String
-        ' When the setting is Nothing, nothing is toggled, including the menu check mark.
-        If Not My.Settings.listview1shownheaders = Nothing Then
+        ' When the setting is Nothing, nothing is toggled, including the menu check mark. An empty
+        ' setting, with every column hidden, still toggles.
+        If My.Settings.listview1shownheaders IsNot Nothing Then
             tempstring = My.Settings.listview1shownheaders
 
             'check if passed detailoption is shown, if so, hide it, save settings, if not, show it, and save settings.
@@ -212,7 +213,7 @@ Partial Public Class Form1
         Dim tempstring As String
 
 
-        If Not My.Settings.listview2shownheaders = Nothing Then
+        If My.Settings.listview2shownheaders IsNot Nothing Then
 
             tempstring = My.Settings.listview2shownheaders
 
@@ -277,7 +278,7 @@ Partial Public Class Form1
 
                     ' Removing the file name from the full path leaves the folder with its
                     ' trailing backslash. For example, "C:\Pics\a.jpg" becomes "C:\Pics\".
-                    SourcefolderName = Replace(dobj(0), FirstFile, "")
+                    SourcefolderName = Microsoft.VisualBasic.Left(dobj(0), Len(dobj(0)) - Len(FirstFile))
 
                     dtype = False
 

@@ -354,6 +354,8 @@ Partial Public Class Form1
                             ' Sizes are in units of 1000 bytes rounded to two places; 1536 bytes
                             ' shows as 1.54KB.
                             ttoolstip = "File size = " & Math.Round(myInfo.Length / 1000, 2).ToString & "KB" & vbCr & vbCr & "Image Properties:" & vbCr & "Width = " & mybmp.Width.ToString & vbCr & "Height = " & mybmp.Height.ToString & vbCr & "Horizontal Resolution = " & mybmp.HorizontalResolution.ToString & " dpi" & vbCr & "Verticall Resolution = " & mybmp.VerticalResolution.ToString & " dpi" & vbCr
+                            ' Releases the image file, which the Bitmap keeps open while alive.
+                            mybmp.Dispose()
                         Catch
                             'Show Question Icon (For no thumbnail)
                             ImageListfiles1.Images.Add(item.ImageKey, My.Resources.Question)

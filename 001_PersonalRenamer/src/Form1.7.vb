@@ -42,7 +42,9 @@ Partial Public Class Form1
                             logitem("**Skip file rename [" & ComboBox_Source_Dir.Text & item.Text & "] (No changes to filename)")
                         End If
                     End If
-                    applyattributestofile(RENAMEDFILEORNAME)
+                    ' Dates and attributes go to the renamed file, or to the file itself when its name
+                    ' stays as it was, never to another file already holding the new name.
+                    If item.Text = ORIGNALFILENAMEORNAME Or Not My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.Text) Then applyattributestofile(RENAMEDFILEORNAME)
                     ToolStripProgressBar1.Increment(1)
                     ' The count is read back from the label text, so it must start with a number,
                     ' e.g. "4 Files Processed" becomes "5 Files Processed".
@@ -88,12 +90,13 @@ Partial Public Class Form1
                                 End If
                             End Try
                         End If
+                        ' Only a file this batch moved or copied gets the dates and attributes.
+                        applyattributestofile(RENAMEDFILEORNAME)
                     Else
                         If My.Settings("LOGFILEERRORS") = True Then
                             logitem("**Skipped File [" & ComboBox_Source_Dir.Text & item.Text & "] (Destination file already exists or / Source File does not exist)")
                         End If
                     End If
-                    applyattributestofile(RENAMEDFILEORNAME)
                     ToolStripProgressBar1.Increment(1)
                     labelstatuslistboxlog.Text = CDbl(Split(labelstatuslistboxlog.Text, " ")(0)) + 1 & " Files Processed"
                     If Timer2.Enabled = True Then
@@ -173,9 +176,9 @@ Partial Public Class Form1
                             ' "cdefgh" to "fgh" and gives "abfgh".
                             filenamestring = Mid(filenamestring, NumericUpDown_trimleft.Value + 1)
                         ElseIf Checkbox_filetrimleft2.Checked = True Then
-                            If Len(filenamestring) > NumericUpDown_trimleft.Value + 1 Then
+                            If Len(filenamestring) > NumericUpDown_trimleft.Value Then
                                 ' This keeps only the first n characters, e.g. "abcdefgh" with n =
-                                ' 3 gives "abc"; names no longer than n + 1 stay unchanged.
+                                ' 3 gives "abc"; names no longer than n stay unchanged.
                                 filenamestring = StrReverse(Mid(StrReverse(filenamestring), Len(filenamestring) - NumericUpDown_trimleft.Value + 1))
                             End If
                         End If
@@ -195,7 +198,7 @@ Partial Public Class Form1
                         If Checkbox_filetrimright.Checked = True Then
                             filenamestring = StrReverse(Mid(StrReverse(filenamestring), NumericUpDown_trimright.Value + 1))
                         ElseIf Checkbox_filetrimright2.Checked = True Then
-                            If Len(filenamestring) > NumericUpDown_trimright.Value + 1 Then
+                            If Len(filenamestring) > NumericUpDown_trimright.Value Then
                                 ' This keeps only the last n characters, e.g. "abcdefgh" with n =
                                 ' 3 gives "fgh".
                                 filenamestring = Mid(filenamestring, Len(filenamestring) - NumericUpDown_trimright.Value + 1)

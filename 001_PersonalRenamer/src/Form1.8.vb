@@ -102,8 +102,8 @@ Partial Public Class Form1
             Catch ex As Exception
                 MsgBox(ex.Message)
                 DisableRenameStart("Access to """ & ComboBox_Source_Dir.Text & """ was denied.")
-                ' Leaving here skips the reset at the end, so usefilesinlistview1 keeps its value
-                ' for the next call.
+                ' The list is already cleared, so the next call must list the whole folder.
+                usefilesinlistview1 = False
                 Exit Sub
             End Try
             ToolStripProgressBar1.Value = 0
@@ -311,6 +311,7 @@ Partial Public Class Form1
             Catch ex As Exception
                 MsgBox(ex.Message)
                 DisableRenameStart("Access to """ & ComboBox_Source_Dir.Text & """ was denied.")
+                usefilesinlistview1 = False
                 Exit Sub
             End Try
             ToolStripProgressBar1.Value = 0
@@ -325,8 +326,8 @@ Partial Public Class Form1
 
             Dim di As System.IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             For Each FolderName In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
-                ' FolderName is the full path, so the filter below is matched against the whole
-                ' path while the list shows only di2.Name.
+                ' FolderName is the full path; the filter below is matched against di2.Name, the
+                ' name the list shows.
                 Dim di2 As System.IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(FolderName)
 
                 If usefilesinlistview1 = True And filenames_list_wout_fullpath.Contains(di2.Name) = False Then
@@ -334,7 +335,7 @@ Partial Public Class Form1
                 End If
 
                 '_____________________________________________________________
-                If FolderName Like ComboBox_SourceDir_Wildcard.SelectedItem Or UCase(FolderName) Like UCase(ComboBox_SourceDir_Wildcard.Text) Then
+                If di2.Name Like ComboBox_SourceDir_Wildcard.SelectedItem Or UCase(di2.Name) Like UCase(ComboBox_SourceDir_Wildcard.Text) Then
                     If LCase(di2.Attributes.ToString) Like "*system*" And My.Settings.showsystemitems = False Then 'Checks for system files. 1st condition.
                         Continue For
                     End If

@@ -213,15 +213,15 @@ Partial Public Class Form1
                                         holderlistview2itm.SubItems.Add(ListView1.Items(holderlistview2itm.Index).SubItems(items.Index).Text)
                                     Case "Created"
                                         If CheckBox_filecreateddate.Checked = True Then
-                                            ' A chosen date is shown converted to UTC. Dates that
-                                            ' are not overridden are copied as ListView1 text.
-                                            holderlistview2itm.SubItems.Add(DateTimePicker_filecreated.Value.ToUniversalTime())
+                                            ' A chosen date is shown in local time, like ListView1.
+                                            ' Dates that are not overridden are copied as its text.
+                                            holderlistview2itm.SubItems.Add(DateTimePicker_filecreated.Value.ToString)
                                         Else
                                             holderlistview2itm.SubItems.Add(ListView1.Items(holderlistview2itm.Index).SubItems(items.Index).Text)
                                         End If
                                     Case "Modified"
                                         If CheckBox_filemodifieddate.Checked = True Then
-                                            holderlistview2itm.SubItems.Add(DateTimePicker_filemodified.Value.ToUniversalTime())
+                                            holderlistview2itm.SubItems.Add(DateTimePicker_filemodified.Value.ToString)
                                         Else
                                             holderlistview2itm.SubItems.Add(ListView1.Items(holderlistview2itm.Index).SubItems(items.Index).Text)
                                         End If

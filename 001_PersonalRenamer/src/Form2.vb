@@ -338,7 +338,7 @@ Public Class Form2
                     ListBox_dest.Items.Add(My.Computer.FileSystem.GetName(thefile2))
                 Next
             Else
-                Label_sourcefiles.Text = Form1.ComboBox_Source_Dir.Text
+                Label_sourcefiles.Text = path
                 Label_destinationfiles.Text = ""
                 For Each thefile As String In My.Computer.FileSystem.GetFiles(path)
                     F = My.Computer.FileSystem.GetFileInfo(thefile)
@@ -352,6 +352,8 @@ Public Class Form2
 
     Private Sub UpdateServiceStatus()
         ListBox_ServiceMonitorStatus.Items.Clear()
+        ' The controller keeps the status it last read until it is refreshed.
+        ServiceController1.Refresh()
 
         ' StartPending, StopPending and other pending states leave the buttons as they were.
         ' Paused also shows "Stop" so the service can be stopped from that state.
@@ -485,10 +487,10 @@ Public Class Form2
             If ServiceController1.Status = ServiceProcess.ServiceControllerStatus.Stopped Then
                 Try
                     ' The rename settings list goes to the service as start arguments.
-                    ' WaitForStatus without a timeout blocks this thread until the service reports
-                    ' Running.
+                    ' WaitForStatus waits at most 30 seconds for Running; a service that does not get
+                    ' there, or stops again, ends in the Catch.
                     ServiceController1.Start(argumentsenttoservice)
-                    ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                    ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
                     ' The folders are saved only after the service reaches Running. A failed start
                     ' keeps the previous values for the service tab's folder lists.
                     My.Settings.sourcedirsenttoservice = Form1.ComboBox_Source_Dir.Text
@@ -508,7 +510,7 @@ Public Class Form2
             If ServiceController1.Status = ServiceProcess.ServiceControllerStatus.Running Or ServiceController1.Status = ServiceProcess.ServiceControllerStatus.Paused Then
                 Try
                     ServiceController1.Stop()
-                    ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
+                    ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped, TimeSpan.FromSeconds(30))
                 Catch ex As Exception
                     MsgBox("Could not stop the Personal Renamer Monitor service: " & ex.Message)
                 End Try
@@ -531,7 +533,7 @@ Public Class Form2
         If ServiceController1.Status = ServiceProcess.ServiceControllerStatus.Paused Then
             Try
                 ServiceController1.Continue()
-                ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
 
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -547,7 +549,7 @@ Public Class Form2
         If ServiceController1.Status = ServiceProcess.ServiceControllerStatus.Running Then
             Try
                 ServiceController1.Pause()
-                ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Paused)
+                ServiceController1.WaitForStatus(ServiceProcess.ServiceControllerStatus.Paused, TimeSpan.FromSeconds(30))
 
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -577,7 +579,7 @@ Public Class Form2
             If TextBox_servicelogfile.Text = String.Empty Then
                 CheckBox_logservicemontitor.Checked = False
                 MsgBox("Please set log filename before choosing this option.")
-            ElseIf My.Computer.FileSystem.DirectoryExists(Replace(TextBox_servicelogfile.Text, My.Computer.FileSystem.GetName(TextBox_servicelogfile.Text), "")) Then
+            ElseIf My.Computer.FileSystem.DirectoryExists(Microsoft.VisualBasic.Left(TextBox_servicelogfile.Text, Len(TextBox_servicelogfile.Text) - Len(My.Computer.FileSystem.GetName(TextBox_servicelogfile.Text)))) Then
                 My.Settings.logserviceinfotofile = True
             Else
                 CheckBox_logservicemontitor.Checked = False

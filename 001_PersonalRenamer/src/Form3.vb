@@ -77,6 +77,9 @@ Public Class Form3
         My.Settings.Save()
         Form1.loadpreferences()
         Form1.loadallcolors()
+        ' This dialog's own boxes and opacity bar show the restored values too.
+        loadpreferences()
+        Colors_Form_Load(Me, EventArgs.Empty)
     End Sub
 
     Private Sub CheckBox_log_renames_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_log_renames.CheckedChanged
@@ -226,7 +229,7 @@ Public Class Form3
 
     Private Sub Button_fonts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_fonts.Click
         ' This uses Form1's font dialog, so the dialog opens with the last font it held.
-        Form1.FontDialog1.ShowDialog()
+        If Form1.FontDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         My.Settings.listviewfont = Form1.FontDialog1.Font
         Form1.loadfonts()
     End Sub
@@ -300,7 +303,7 @@ Public Class Form3
             End If
             ' Removing the file name from the path leaves its folder: "C:\cfg\a.ini" becomes
             ' "C:\cfg\". Only that folder has to exist, so the file itself may not be there yet.
-            If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
+            If My.Computer.FileSystem.DirectoryExists(Microsoft.VisualBasic.Left(TextBox_loadsettingsfileatstartup.Text, Len(TextBox_loadsettingsfileatstartup.Text) - Len(My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text)))) = True Then
                 My.Settings.loadsettingsfileatstartup = True
                 My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
 
@@ -331,7 +334,7 @@ Public Class Form3
     Private Sub CheckBox_savesettinstofileatshutdown_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_savesettinstofileatshutdown.CheckedChanged
         If CheckBox_savesettinstofileatshutdown.Checked Then
             'check txt box directory exists.
-            If My.Computer.FileSystem.DirectoryExists(Replace(TextBox_loadsettingsfileatstartup.Text, My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text), "")) = True Then
+            If My.Computer.FileSystem.DirectoryExists(Microsoft.VisualBasic.Left(TextBox_loadsettingsfileatstartup.Text, Len(TextBox_loadsettingsfileatstartup.Text) - Len(My.Computer.FileSystem.GetName(TextBox_loadsettingsfileatstartup.Text)))) = True Then
                 My.Settings.savesettingstofileonshutdown = True
                 My.Settings.settingsfiletoloadatstartup = TextBox_loadsettingsfileatstartup.Text
             Else

@@ -21,8 +21,14 @@ Public Class PRMonitorService
     Private logfile As Object = String.Empty
 
     Public Sub OnTimedEvent(ByVal source As Object, ByVal e As ElapsedEventArgs)
-        logitem("Timer Starting Rename Process")
-        startservicerename()
+        ' A tick that comes while a scan still runs is skipped, so scans never overlap.
+        If Not Threading.Monitor.TryEnter(Me) Then Exit Sub
+        Try
+            logitem("Timer Starting Rename Process")
+            startservicerename()
+        Finally
+            Threading.Monitor.Exit(Me)
+        End Try
     End Sub
 
     Public Sub New()
@@ -38,7 +44,7 @@ Public Class PRMonitorService
     Private Sub logitem(ByVal itemtolog As String)
         ' A line is written only when the folder part of the log path exists. The file is opened
         ' and closed for every line.
-        If My.Computer.FileSystem.DirectoryExists(Replace(Me.logfile, My.Computer.FileSystem.GetName(Me.logfile), "")) = True Then
+        If My.Computer.FileSystem.DirectoryExists(Left(Me.logfile, Len(Me.logfile) - Len(My.Computer.FileSystem.GetName(Me.logfile)))) = True Then
             Dim writer = My.Computer.FileSystem.OpenTextFileWriter(Me.logfile, True)
             writer.writeline(itemtolog)
             writer.Close()
@@ -109,7 +115,7 @@ Public Class PRMonitorService
                     info.LastWriteTime = findsetting("DateTimePicker_filemodified")
                 End If
             Catch ex As Exception
-
+                logitem("Cannot set file dates: " & ex.Message)
             End Try
             If findsetting("CheckBox_applyfileattributes") = "True" Then
                 '***** FILE ATTRIBUTES
@@ -139,8 +145,7 @@ Public Class PRMonitorService
     End Function
     Private Function remove_all_letters(ByVal string_in As String)
         If string_in <> String.Empty Then
-            ' The comma inside the class means commas are removed along with ASCII letters.
-            Return Regex.Replace(string_in, "[A-Z,a-z]", "")
+            Return Regex.Replace(string_in, "[A-Za-z]", "")
         Else : Return ""
         End If
     End Function
@@ -153,9 +158,9 @@ Public Class PRMonitorService
     End Function
     Private Function remove_all_symbols(ByVal string_in As String)
         If string_in <> String.Empty Then
-            ' The class keeps ASCII letters, digits, spaces, commas and '^'; everything else,
-            ' including accented letters, is removed.
-            Return Regex.Replace(string_in, "[^A-Z,^a-z,^0-9,^ ]", "")
+            ' The class keeps ASCII letters, digits and spaces; everything else, including
+            ' accented letters, is removed.
+            Return Regex.Replace(string_in, "[^A-Za-z0-9 ]", "")
         Else : Return ""
         End If
     End Function
@@ -261,8 +266,8 @@ Public Class PRMonitorService
                             firststring = Mid(firststring, findsetting("NumericUpDown_trimleft") + 1)
                         ElseIf findsetting("Checkbox_filetrimleft2") = "True" Then
                             ' With rest "CDEFG" and trimleft 3 this keeps "CDE". Strings of
-                            ' trimleft+1 characters or fewer are left unchanged.
-                            If Len(firststring) > findsetting("NumericUpDown_trimleft") + 1 Then
+                            ' trimleft characters or fewer are left unchanged.
+                            If Len(firststring) > findsetting("NumericUpDown_trimleft") Then
                                 'Delete all charectors except the last [trimleft] from the end of the string
                                 firststring = StrReverse(Mid(StrReverse(firststring), Len(firststring) - findsetting("NumericUpDown_trimleft") + 1))
                             End If
@@ -290,7 +295,7 @@ Public Class PRMonitorService
                             firststring = StrReverse(Mid(StrReverse(firststring), findsetting("NumericUpDown_trimright") + 1))
                         ElseIf findsetting("Checkbox_filetrimright2") = "True" Then
                             ' With rest "ABCDE" and trimright 2 this keeps "DE".
-                            If Len(firststring) > findsetting("NumericUpDown_trimright") + 1 Then
+                            If Len(firststring) > findsetting("NumericUpDown_trimright") Then
                                 'Delete all charectors except the last [trimright] from the end of the string
                                 firststring = Mid(firststring, Len(firststring) - findsetting("NumericUpDown_trimright") + 1)
                             End If
@@ -313,7 +318,8 @@ Public Class PRMonitorService
                         ' Each pair is "old | new" with spaces around the bar. Pairs run in list
                         ' order, each on the result of the previous one.
                         Dim replacespl = Split(itmtoreplace, " | ")
-                        firststring = Replace(firststring, replacespl(0), replacespl(1))
+                        ' An entry without the bar, such as the empty one after a trailing '?', is skipped.
+                        If UBound(replacespl) > 0 Then firststring = Replace(firststring, replacespl(0), replacespl(1))
                     Next
                 End If
                 If Me.msettingsextensionreplace IsNot Nothing Then
@@ -321,7 +327,7 @@ Public Class PRMonitorService
                         Dim replacespl = Split(itmtoreplace, " | ")
                         ' The extension still holds its leading dot, so a pair can match or
                         ' replace the dot.
-                        fileextension = Replace(fileextension, replacespl(0), replacespl(1))
+                        If UBound(replacespl) > 0 Then fileextension = Replace(fileextension, replacespl(0), replacespl(1))
                     Next
                 End If
             End If
@@ -450,9 +456,9 @@ Public Class PRMonitorService
                     Else
                         logitem("Cannot rename file already exists: " & file & " --> " & filename)
                     End If
-                    ' Dates and attributes go to whatever file sits at the target path, whether or
-                    ' not this pass renamed it.
-                    applyattributestofile(newfilnm)
+                    ' Dates and attributes go to the file at the target path only when this pass
+                    ' renamed the file there or its name stays as it was, never to another file.
+                    If My.Computer.FileSystem.GetName(file) = filename Or Not My.Computer.FileSystem.FileExists(file) Then applyattributestofile(newfilnm)
                 End If
             Next file
             GC.Collect()
@@ -468,7 +474,8 @@ Public Class PRMonitorService
                     filename = consRename(Rename_File_string(filename))
                     newfilnm = Me.msettingsDD & filename
                     logitem("New filename with path: " & newfilnm)
-                    If My.Computer.FileSystem.GetName(file) <> filename And Not My.Computer.FileSystem.FileExists(newfilnm) = True Then
+                    ' A file whose name stays as it was is moved too.
+                    If Not My.Computer.FileSystem.FileExists(newfilnm) = True Then
                         Try
                             ' Different folders need MoveFile with a full target path; RenameFile
                             ' in the other branch takes only the new name.
@@ -480,7 +487,7 @@ Public Class PRMonitorService
                     Else
                         logitem("Cannot rename file already exists: " & file & " --> " & newfilnm)
                     End If
-                    applyattributestofile(newfilnm)
+                    If Not My.Computer.FileSystem.FileExists(file) Then applyattributestofile(newfilnm)
                 End If
             Next file
         End If
@@ -530,6 +537,7 @@ Public Class PRMonitorService
     End Sub
 
     Protected Overrides Sub OnStop()
+        aTimer.Dispose()
         Me.ExitCode = 0
     End Sub
     Protected Overrides Sub OnShutdown()

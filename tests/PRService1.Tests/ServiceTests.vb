@@ -59,7 +59,7 @@ Public Class ServiceTests
             "CheckBox_useconsnumsb4file>False", "CheckBox_useconslettersb4file>False", "NumericUpDown_beginconsecwithnum1>1",
             "NumericUpDown_padbeginningnums>0", "Label_conslettercase1>False", "CheckBox_customendstring>True", "TextBox_End_String>_end",
             "CheckBox_useconsnumsafterfile>False", "CheckBox_useconslettersafterfile>True", "NumericUpDown_beginconsecwithnum2>2",
-            "NumericUpDown_padendingnums>0", "Label_conslettercase2>True", "REPLACECHARS>?o | 0?W | V", "REPLACEEXTENSIONS>?.txt | .md",
+            "NumericUpDown_padendingnums>0", "Label_conslettercase2>True", "REPLACECHARS>?o | 0?W | V?", "REPLACEEXTENSIONS>?.txt | .md",
             "Checkbox_filetrimleft>True", "Checkbox_filetrimleft2>False", "Checkbox_filetrimright>False", "Checkbox_filetrimright2>False",
             "NumericUpDown_trimleft>2", "NumericUpDown_trimright>0", "NumericUpDown_trimstart>0", "NumericUpDown_trimstart2>0",
             "CheckBox_applyfileattributes>False", "CheckBox_fileattributereadonly>False", "CheckBox_fileattributehide>False",
@@ -67,12 +67,32 @@ Public Class ServiceTests
             "CheckBox_filecreateddate>False", "CheckBox_filemodifieddate>False"})
         Try
             svc.startservicerename()
-            ' Spaces and symbols out, 2 trimmed on the left, o->0 then W->V, .txt->.md, end text, then lower-case letter b.
+            ' Spaces and symbols out, 2 trimmed on the left, o->0 then W->V (the empty entry after the last '?' skipped), .txt->.md, end text, then lower-case letter b.
             Assert.Equal(New String() {"Hell0V0rld_endb.md", "other.dat"}, Array.ConvertAll(Directory.GetFiles(d), Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray())
         Finally
             svc.Toolstrip_PauseServicemonitor.PerformClick()
             svc.Dispose()
             Directory.Delete(d, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MovesFilesWithUnchangedNamesAndSetsAttributesOnlyOnFilesItMoved()
+        Dim src = NewFolder(), dst = NewFolder()
+        File.WriteAllText(src & "a.txt", "new") : File.WriteAllText(src & "b.txt", "")
+        File.WriteAllText(dst & "a.txt", "other")
+        Dim svc = StartService(New String() {"TIMER>600000", "SOURCEDIR>" & src, "DESTDIR>" & dst, "WILDCARD>*.txt",
+            "CheckBox_applyfileattributes>True", "CheckBox_fileattributereadonly>True"})
+        Try
+            svc.startservicerename()
+            Assert.Equal(New String() {"a.txt"}, Array.ConvertAll(Directory.GetFiles(src), Function(f) Path.GetFileName(f)))
+            Assert.True(New FileInfo(dst & "b.txt").IsReadOnly)
+            Assert.False(New FileInfo(dst & "a.txt").IsReadOnly)
+            Assert.Equal("other", File.ReadAllText(dst & "a.txt"))
+        Finally
+            svc.Toolstrip_PauseServicemonitor.PerformClick()
+            svc.Dispose()
+            Directory.Delete(src, True) : Directory.Delete(dst, True)
         End Try
     End Sub
 End Class

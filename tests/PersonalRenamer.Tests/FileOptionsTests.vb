@@ -55,7 +55,13 @@ Public Class FileOptionsTests
         Dim form As Form1 = OpenOn(folder, "a.txt")
         Dim day As New Date(2001, 2, 3, 4, 5, 6)
         form.DateTimePicker_filemodified.Value = day
+        ' the detailed preview shows the chosen date in local time, as the source list shows dates
+        Environment.SetEnvironmentVariable("TZ", "Asia/Tokyo") : TimeZoneInfo.ClearCachedData()
+        form.comboboxlistviewtype.SelectedIndex = 1
         form.CheckBox_filemodifieddate.Checked = True
+        Dim previewed As String = form.ListView2.Items(0).SubItems(form.ListView2.Columns.Cast(Of ColumnHeader).First(Function(c) c.Text = "Modified").Index).Text
+        Environment.SetEnvironmentVariable("TZ", Nothing) : TimeZoneInfo.ClearCachedData()
+        Selecting(form, "a.txt")
         form.ApplyAttributeSettingsToSourceFilesToolStripMenuItem.PerformClick()
         Dim selectedonly As Boolean = File.GetLastWriteTime(folder & "a.txt") = day And File.GetLastWriteTime(folder & "b.txt") <> day
         form.CheckBox_applyfileattributes.Checked = True
@@ -63,6 +69,7 @@ Public Class FileOptionsTests
         form.TabControl1.SelectedTab = form.TabPage3
         form.Button_applyattributestosrcfiles.PerformClick()
         CloseMain(form)
+        Assert.Equal(day.ToString, previewed)
         Assert.True(selectedonly)
         Assert.Equal(day, File.GetLastWriteTime(folder & "b.txt"))
         Assert.True(New FileInfo(folder & "a.txt").IsReadOnly And New FileInfo(folder & "b.txt").IsReadOnly)
@@ -149,7 +156,16 @@ Public Class FileOptionsTests
         File.WriteAllText(folder & "bad.ini", "nothing here")
         Run(form, "loadallrenamsettings", folder & "bad.ini")
         Run(form, "loadallrenamsettings", folder & "none.ini")
+        ' a file cut off before its Filter, Destination Dir or EndForm1 line ends the load
+        Dim lines As String() = File.ReadAllLines(settingsfile)
+        For Each cut As String In {"[Filter]", "[Destination Directory]", "EndForm1"}
+            form.CheckBox_filenameuppercase.Checked = False
+            File.WriteAllLines(folder & "cut.ini", lines.TakeWhile(Function(l) Not l.Contains(cut)))
+            Run(form, "loadallrenamsettings", folder & "cut.ini")
+        Next
+        Dim cutloaded As Boolean = form.CheckBox_filenameuppercase.Checked
         CloseMain(form)
+        Assert.True(cutloaded)
         Assert.Equal({folder, "*.txt", "True", "_end", "a | b", "a.txt"}, loaded)
         Assert.Contains(settingsfile & vbCr & "Has been successfuly saved.", Messages)
         Assert.Contains(Messages, Function(m) m.StartsWith("File Format is incorrect"))
@@ -184,11 +200,17 @@ Public Class FileOptionsTests
         Dim sizes As String() = {0, 999, 1536, 2500000, 3000000000.0, 1.0E+18}.Select(Function(n) CStr(form.roundandreturnfilesize(n))).ToArray()
         Dim monitor As New Form2
         Dim minutes As String() = {5, 59, 61, 125, 600, 1800}.Select(Function(n) CStr(monitor.secondstominstring(n))).ToArray()
+        Dim randomletters As String = form.rstring(12)
+        Dim randomdigits As String() = {form.rstr(0), form.rstr(12)}
         monitor.Dispose()
         CloseMain(form)
         Assert.Equal({"A", "Z", "AA", "AZ", "BA", "ZZ", "AAA", ""}, letters)
         Assert.Equal({"0", "999 B", (1.54).ToString & " KB", (2.5).ToString & " MB", "3 GB", ""}, sizes)
         Assert.Equal({"00:05", "00:59", "01:01", "02:05", "10:00", "30:00"}, minutes)
+        Assert.Matches("^[A-Z]{12}$", randomletters)
+        Assert.True(randomletters.Distinct().Count() > 1, randomletters)
+        Assert.Equal("", randomdigits(0))
+        Assert.Matches("^[0-9]{12}$", randomdigits(1))
     End Sub
 
 End Class

@@ -173,6 +173,12 @@ Public Class FolderTests
         Dim sizehidden As Boolean = form.ListView1.Columns(1).Width = 0 And Not form.SizeToolStripMenuItem.Checked
         Run(form, "SizeToolStripMenuItem_Click", form.SizeToolStripMenuItem, EventArgs.Empty)
         Dim sizeshown As Boolean = form.ListView1.Columns(1).Width > 0 And form.SizeToolStripMenuItem.Checked
+        ' with every column hidden, a column can still be shown again
+        For Each column As ToolStripMenuItem In form.buttonviewdetailoptions1.DropDownItems.OfType(Of ToolStripMenuItem).Where(Function(c) c.Checked).ToArray()
+            column.PerformClick()
+        Next
+        Run(form, "SizeToolStripMenuItem_Click", form.SizeToolStripMenuItem, EventArgs.Empty)
+        Dim reshown As Boolean = form.ListView1.Columns(1).Width > 0 And form.SizeToolStripMenuItem.Checked
         form.ListView1.Items(0).Selected = True
         Dim first As String = form.ListView1.Items(0).Text
         Run(form, "Buttonremoveitemsfromlistview1_Click", Nothing, EventArgs.Empty)
@@ -189,6 +195,7 @@ Public Class FolderTests
         Assert.Equal(4, images)
         Assert.True(sizehidden)
         Assert.True(sizeshown)
+        Assert.True(reshown)
         Assert.Equal(3, afterremove.Length)
         Assert.DoesNotContain(first, afterremove)
         Assert.Equal(kept.OrderBy(Function(n) n).ToArray(), afterkeep)

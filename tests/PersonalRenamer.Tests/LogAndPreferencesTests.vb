@@ -17,6 +17,13 @@ Public Class LogAndPreferencesTests
         AnswerFileDialog(form.SaveFileDialog2, folder & "copy.log")
         Run(form, "buttonsavelogtofile_Click", Nothing, EventArgs.Empty)
         Dim listed As Integer = form.ListBox_log.Items.Count
+        Dim appended As String() = File.ReadAllLines(folder & "copy.log").Skip(2).ToArray()
+        ' saving asked for by the user is done even with the log file setting off
+        Personal_Renamer.My.MySettings.Default.MAINTAINLOGFILE = False
+        Answer = DialogResult.No
+        AnswerFileDialog(form.SaveFileDialog2, folder & "copy.log")
+        Run(form, "buttonsavelogtofile_Click", Nothing, EventArgs.Empty)
+        Dim replaced As String() = File.ReadAllLines(folder & "copy.log").Skip(2).ToArray()
         Run(form, "buttonclearlog_Click", Nothing, EventArgs.Empty)
         Dim afterclear As Integer = form.ListBox_log.Items.Count
         CloseMain(form)
@@ -27,7 +34,8 @@ Public Class LogAndPreferencesTests
         Assert.Equal(3, runlog.Length)
         Assert.StartsWith("[Personal Renamer] Log Created", runlog(0))
         Assert.Equal("first", runlog(2))
-        Assert.Equal(New String() {"first", "second", "first", "second"}, File.ReadAllLines(folder & "copy.log").Skip(2).ToArray())
+        Assert.Equal(New String() {"first", "second", "first", "second"}, appended)
+        Assert.Equal(New String() {"first", "second"}, replaced)
         Assert.Contains(Messages, Function(m) m.StartsWith("File Exists"))
         Assert.Equal(2, listed)
         Assert.Equal(0, afterclear)
@@ -41,7 +49,7 @@ Public Class LogAndPreferencesTests
         Run(form, "logitemtofile", "y", folder & "gone/a.log")
         Run(form, "logitems", New List(Of String) From {"z"}, folder & "gone/a.log")
         Personal_Renamer.My.MySettings.Default.MAINTAINLOGFILE = False
-        Run(form, "logitems", New List(Of String) From {"z"}, folder & "b.log")
+        Run(form, "logitemtofile", "z", folder & "b.log")
         CloseMain(form)
         Assert.Equal("Directory for log file does not exist:" & vbNewLine & folder & "gone/", Assert.Single(Messages))
         Assert.False(Directory.Exists(folder & "gone"))
@@ -70,6 +78,16 @@ Public Class LogAndPreferencesTests
         Personal_Renamer.My.MySettings.Default.listviewfont = New Drawing.Font("Arial", 14)
         prefs.ListBox1.SelectedIndex = 0
         Run(prefs, "Button_restorecurrentcolor_Click", Nothing, EventArgs.Empty)
+        ' Cancel in the font dialog keeps the font
+        Dim cancelling As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler cancelling.Tick, Sub()
+                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Text = "Font").ToArray()
+                                            box.DialogResult = DialogResult.Cancel
+                                        Next
+                                    End Sub
+        Run(prefs, "Button_fonts_Click", Nothing, EventArgs.Empty)
+        cancelling.Dispose()
+        Dim keptsize As Single = Personal_Renamer.My.MySettings.Default.listviewfont.Size
         Run(prefs, "Button_resetfilenamefont_Click", Nothing, EventArgs.Empty)
         Dim colour As Drawing.Color = form.ListView1.ForeColor, fontsize As Single = form.ListView1.Font.Size
         Dim s As Personal_Renamer.My.MySettings = Personal_Renamer.My.MySettings.Default
@@ -83,6 +101,7 @@ Public Class LogAndPreferencesTests
         Assert.True(grid)
         Assert.Equal(0.6, opacity, 2)
         Assert.Equal(Drawing.Color.FromKnownColor(Drawing.KnownColor.WindowText), colour)
+        Assert.Equal(14.0F, keptsize)
         Assert.Equal(8.25F, fontsize)
     End Sub
 

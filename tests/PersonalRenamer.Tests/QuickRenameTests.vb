@@ -135,7 +135,16 @@ Public Class QuickRenameTests
         form.UNDOARENAME(0)
         Dim left As String = Personal_Renamer.My.MySettings.Default.UNDOLIST
         form.UNDOARENAME(0)
+        ' the newest 21 entries are kept, and a repeated entry moves to the front
+        For n As Integer = 1 To 25
+            form.SAVERENAMETOUNDOLIST("R", folder & n & ".txt", folder & n & ".new")
+        Next
+        form.SAVERENAMETOUNDOLIST("R", folder & "20.txt", folder & "20.new")
+        Dim kept As String() = Split(Personal_Renamer.My.MySettings.Default.UNDOLIST, "?")
         CloseMain(form)
+        Assert.Equal(21, kept.Length)
+        Assert.Equal({"R>" & folder & "20.new>" & folder & "20.txt", "R>" & folder & "25.new>" & folder & "25.txt"}, kept.Take(2))
+        Assert.Equal("R>" & folder & "5.new>" & folder & "5.txt", kept.Last())
         Assert.Equal({"R>" & folder & "gone.txt>" & folder & "missing.txt", "C>" & folder & "copy.txt>" & folder & "orig.txt", "M>" & folder & "sub/moved.txt>" & folder & "moved.txt", ""}, entries)
         Assert.True(File.Exists(folder & "moved.txt"))
         Assert.False(File.Exists(folder & "sub/moved.txt"))

@@ -95,9 +95,18 @@ Public Class RenameTests
         form.ListBox_Replacechars1.SelectedIndex = 0
         Run(form, "Button_removereplacementchars_Click", Nothing, EventArgs.Empty)
         Dim removed As String() = Pairs(form)
+        ' several selected pairs go at once, in either list
+        For Each list As ListBox In {form.ListBox_Replacechars1, form.ListBox_replacementextensions}
+            list.Items.AddRange({"p | q", "r | s", "t | u"})
+            list.SetSelected(0, True) : list.SetSelected(2, True)
+        Next
+        Run(form, "Button_removereplacementchars_Click", Nothing, EventArgs.Empty)
+        Run(form, "Button_removereplacementextensions_Click", Nothing, EventArgs.Empty)
+        Dim left As String() = form.ListBox_Replacechars1.Items.Cast(Of String).Concat(form.ListBox_replacementextensions.Items.Cast(Of String)).ToArray()
         CloseMain(form)
         Assert.Equal({"aXa.txt -> bXb.log"}, replaced)
         Assert.Equal({"aXa.txt -> aXa.log"}, removed)
+        Assert.Equal({"r | s", "p | q", "t | u"}, left)
     End Sub
 
     <Fact>
@@ -219,6 +228,11 @@ Public Class RenameTests
         File.WriteAllText(source & "one/inside.txt", "x")
         Dim form As Form1 = OpenMain()
         Run(form, "Button_Folderrenamemode_Click", Nothing, EventArgs.Empty)
+        ' the filter matches the folder's own name
+        form.ComboBox_SourceDir_Wildcard.Text = "t*"
+        Load(form, source)
+        Dim filtered As String() = Names(form.ListView1)
+        form.ComboBox_SourceDir_Wildcard.Text = "*"
         Load(form, source)
         form.CheckBox_filenameuppercase.Checked = True
         form.buttonstartrename.PerformClick()
@@ -231,6 +245,7 @@ Public Class RenameTests
         form.buttonstartrename.PerformClick()
         Dim copied As String() = Directory.GetDirectories(destination).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(n) n).ToArray()
         CloseMain(form)
+        Assert.Equal({"two"}, filtered)
         Assert.Equal({"ONE", "TWO"}, renamed)
         Assert.Contains("R>" & source & "ONE>" & source & "one", undo)
         Assert.Equal(1, undone)
