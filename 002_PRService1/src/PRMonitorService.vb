@@ -61,11 +61,11 @@ Public Class PRMonitorService
                     ' Adding or subtracting the bit value is only safe because the attribute text
                     ' was checked first; otherwise the arithmetic would carry into or borrow from
                     ' other attribute bits.
-                    SetAttr(fname, GetAttr(fname) + 1)
+                    SetAttr(fname, GetAttr(fname) + vbReadOnly)
                 End If
             Else
                 If (LCase(info.Attributes.ToString) Like LCase("*readonly*")) = True Then
-                    SetAttr(fname, GetAttr(fname) - 1) 'vbReadOnly
+                    SetAttr(fname, GetAttr(fname) - vbReadOnly)
                 End If
             End If
         End If
@@ -77,11 +77,11 @@ Public Class PRMonitorService
             If (trueorfalse = True) Then
                 If Not (LCase(info.Attributes.ToString) Like LCase("*hidden*")) = True Then
                     ' Hidden is bit value 2, guarded the same way as read-only.
-                    SetAttr(fname, GetAttr(fname) + 2) 'Hidden
+                    SetAttr(fname, GetAttr(fname) + vbHidden)
                 End If
             Else
                 If (LCase(info.Attributes.ToString) Like LCase("*hidden*")) = True Then
-                    SetAttr(fname, GetAttr(fname) - 2)
+                    SetAttr(fname, GetAttr(fname) - vbHidden)
                 End If
             End If
         End If
@@ -92,11 +92,11 @@ Public Class PRMonitorService
             If (trueorfalse = True) Then
                 If Not (LCase(info.Attributes.ToString) Like LCase("*system*")) = True Then
                     ' System is bit value 4, guarded the same way as read-only.
-                    SetAttr(fname, GetAttr(fname) + 4) 'System
+                    SetAttr(fname, GetAttr(fname) + vbSystem)
                 End If
             Else
                 If (LCase(info.Attributes.ToString) Like LCase("*system*")) = True Then
-                    SetAttr(fname, GetAttr(fname) - 4)
+                    SetAttr(fname, GetAttr(fname) - vbSystem)
                 End If
             End If
         End If
@@ -208,7 +208,7 @@ Public Class PRMonitorService
             Dim stringout As String
             Dim fileextension As Object
             Dim firststring As Object
-            Dim doublecarray As Object
+            Dim trimmedstring As Object
 
             logitem("Rename File: " & stringtorename)
 
@@ -247,7 +247,7 @@ Public Class PRMonitorService
                     firststring = remove_all_symbols(firststring)
                 End If
 
-                doublecarray = Nothing
+                trimmedstring = Nothing
                 If findsetting("Checkbox_filetrimleft") = "True" Or _
                 findsetting("Checkbox_filetrimleft2") = "True" Or _
                 findsetting("Checkbox_filetrimright") = "True" Or _
@@ -258,7 +258,7 @@ Public Class PRMonitorService
                         ' trimleft 3 becomes "AB" + "FG".
                         If findsetting("NumericUpDown_trimstart") > 0 Then
                             'Step 1 remove the first [trimstartumeric up down] characters
-                            doublecarray = Mid(firststring, 1, findsetting("NumericUpDown_trimstart"))
+                            trimmedstring = Mid(firststring, 1, findsetting("NumericUpDown_trimstart"))
                             firststring = Mid(firststring, findsetting("NumericUpDown_trimstart") + 1)
                         End If
                         If findsetting("Checkbox_filetrimleft") = "True" Then
@@ -272,9 +272,9 @@ Public Class PRMonitorService
                                 firststring = StrReverse(Mid(StrReverse(firststring), Len(firststring) - findsetting("NumericUpDown_trimleft") + 1))
                             End If
                         End If
-                        If Not doublecarray = Nothing Then
-                            firststring = doublecarray & firststring
-                            doublecarray = Nothing
+                        If Not trimmedstring = Nothing Then
+                            firststring = trimmedstring & firststring
+                            trimmedstring = Nothing
                         End If
                     End If
 
@@ -287,7 +287,7 @@ Public Class PRMonitorService
                         ' "ABC" + "FG".
                         If findsetting("NumericUpDown_trimstart2") > 0 Then
                             'Step 1 remove the first [trimstartumeric up down] characters from the end
-                            doublecarray = StrReverse(Mid(StrReverse(firststring), 1, findsetting("NumericUpDown_trimstart2")))
+                            trimmedstring = StrReverse(Mid(StrReverse(firststring), 1, findsetting("NumericUpDown_trimstart2")))
                             firststring = StrReverse(Mid(StrReverse(firststring), findsetting("NumericUpDown_trimstart2") + 1))
                         End If
                         If findsetting("Checkbox_filetrimright") = "True" Then
@@ -301,9 +301,9 @@ Public Class PRMonitorService
                             End If
                         End If
 
-                        If Not doublecarray = Nothing Then
-                            firststring = firststring & doublecarray
-                            doublecarray = Nothing
+                        If Not trimmedstring = Nothing Then
+                            firststring = firststring & trimmedstring
+                            trimmedstring = Nothing
                         End If
                     End If
                 End If
