@@ -909,8 +909,8 @@ Partial Class Form1
         Me.Checkbox_filetrimright2.Size = New System.Drawing.Size(51, 17)
         Me.Checkbox_filetrimright2.TabIndex = 7
         Me.Checkbox_filetrimright2.Text = "Keep"
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
+        Me.InitializeRenameOptionTabs()
+        Me.InitializeLogTreeAndSourceList()
+        Me.InitializeFileListsAndForm()
     End Sub
 End Class

@@ -5,7 +5,7 @@ Partial Class Form1
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeRenameOptionTabs()
         Me.Checkbox_filetrimright2.UseVisualStyleBackColor = True
         Me.Label4.AutoSize = True
         Me.Label4.Location = New System.Drawing.Point(121, 63)
