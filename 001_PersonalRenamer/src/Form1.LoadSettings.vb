@@ -16,8 +16,8 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub loadallrenamsettings(ByVal filenametoopen As String)
         Dim thesourcedir1 As String
-        Dim tempstr2 As New List(Of String)
-        Dim temp0 As Object = Nothing
+        Dim savedfilenames As New List(Of String)
+        Dim settingsreader As Object = Nothing
 
         ' From here on, any runtime error jumps to endsub1. Examples are a matched key whose line
         ' has no "=", or a value a control rejects. Settings applied before the error stay
@@ -35,49 +35,49 @@ Partial Public Class Form1
             ComboBox_Destination_dir.Text = String.Empty
             ' Held as Object, so ReadLine and Close are bound at run time. ReadLine returns
             ' Nothing at end of file, which ends each search loop below.
-            temp0 = My.Computer.FileSystem.OpenTextFileReader(filenametoopen)
-            Dim temp1 As Object = temp0.readline
-            If temp1 Like "*PRSAVEDATA*" Then
+            settingsreader = My.Computer.FileSystem.OpenTextFileReader(filenametoopen)
+            Dim currentline As Object = settingsreader.readline
+            If currentline Like "*PRSAVEDATA*" Then
                 'To Read a section
-                While temp1 Like "*Filter*" = False And temp1 IsNot Nothing
-                    temp1 = temp0.readline
+                While currentline Like "*Filter*" = False And currentline IsNot Nothing
+                    currentline = settingsreader.readline
                 End While
                 ' The FText line must directly follow the Filter header. Otherwise the filter box,
                 ' which is not cleared above, keeps its previous text.
-                temp1 = temp0.readline
-                If temp1 Like "FText=*" Then
+                currentline = settingsreader.readline
+                If currentline Like "FText=*" Then
                     ' Split(...)(1) keeps only the text between the first and second "=", so a
                     ' filter containing "=" is cut short.
-                    ComboBox_SourceDir_Wildcard.Text = Split(temp1, "=")(1)
+                    ComboBox_SourceDir_Wildcard.Text = Split(currentline, "=")(1)
                 End If
-                While Not temp1 Like "*Source Dir*" And temp1 IsNot Nothing
-                    temp1 = temp0.readline
+                While Not currentline Like "*Source Dir*" And currentline IsNot Nothing
+                    currentline = settingsreader.readline
                 End While
                 'Get the source directory
-                temp1 = temp0.readline
-                thesourcedir1 = Split(temp1, "=")(1)
+                currentline = settingsreader.readline
+                thesourcedir1 = Split(currentline, "=")(1)
                 ' Set before the folder text changes. The final value is decided once the saved
                 ' list is known, in one of the three branches below.
                 usefilesinlistview1 = True
                 ComboBox_Source_Dir.Text = thesourcedir1
-                While temp1 Like "*Destination Dir*" = False And temp1 IsNot Nothing
+                While currentline Like "*Destination Dir*" = False And currentline IsNot Nothing
                     ' The first pass tests the Source Dir value line itself, then each file line
                     ' up to the Destination Dir header. The name before "=" is joined to the
                     ' source folder with no separator, so the folder must end in a backslash:
                     ' "C:\Pics\" and "a.jpg" give "C:\Pics\a.jpg". Names whose file no longer
                     ' exists are dropped without notice.
-                    If temp1 <> Nothing And temp1 <> String.Empty And My.Computer.FileSystem.FileExists(thesourcedir1 & Split(temp1, "=")(0)) Then
-                        tempstr2.Add(Split(temp1, "=")(0))
+                    If currentline <> Nothing And currentline <> String.Empty And My.Computer.FileSystem.FileExists(thesourcedir1 & Split(currentline, "=")(0)) Then
+                        savedfilenames.Add(Split(currentline, "=")(0))
                     End If
-                    temp1 = temp0.readline
+                    currentline = settingsreader.readline
                 End While
                 ' The question is asked only when at least one saved file still exists in the
                 ' source folder.
-                If tempstr2.Count() > 0 Then
+                If savedfilenames.Count() > 0 Then
                     If MsgBox("Would you like to load saved file list.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         ListView1.Items.Clear()
-                        For Each temp3 As String In tempstr2
-                            ListView1.Items.Add(temp3, temp3)
+                        For Each savedfilename As String In savedfilenames
+                            ListView1.Items.Add(savedfilename, savedfilename)
                         Next
                         usefilesinlistview1 = True
                         Populate_listbox1()
@@ -89,170 +89,170 @@ Partial Public Class Form1
                     usefilesinlistview1 = False
                     Populate_listbox1()
                 End If
-                temp1 = temp0.readline
-                Dim thedestinationdir As String = Split(temp1, "=")(1)
+                currentline = settingsreader.readline
+                Dim thedestinationdir As String = Split(currentline, "=")(1)
                 ComboBox_Destination_dir.Text = thedestinationdir
                 ' Without a FORM1SETTINGS header right after the destination line, every rename
                 ' option keeps its current value. The file is still closed and treated as loaded.
-                temp1 = temp0.readline
-                If temp1 Like "*FORM1SETTINGS*" Then
+                currentline = settingsreader.readline
+                If currentline Like "*FORM1SETTINGS*" Then
                     ' These two lines are read by position, not by key: first the copy or move
                     ' button text, then the monitor tick count.
-                    temp1 = temp0.readline
-                    buttoncopyormove.Text = Split(temp1, "=")(1)
+                    currentline = settingsreader.readline
+                    buttoncopyormove.Text = Split(currentline, "=")(1)
                     'Autotimer Tick Marks
-                    temp1 = temp0.readline
+                    currentline = settingsreader.readline
                     ' The string is converted to Decimal implicitly. A value outside the control's
                     ' Minimum and Maximum throws and ends the load through the error handler.
-                    Form2.NumericUpDownmonitorsourcedirtick.Value = Split(temp1, "=")(1)
+                    Form2.NumericUpDownmonitorsourcedirtick.Value = Split(currentline, "=")(1)
                     'everything else on form1
-                    temp1 = temp0.readline
+                    currentline = settingsreader.readline
                     ' After the two fixed lines, each line is dispatched on the text before its
                     ' first "=". Unknown keys are skipped, so these lines may come in any order.
                     ' Section marker lines hold no "=", so the whole line is the key.
-                    Dim tempvariable As Object = Split(temp1, "=")(0)
-                    While temp1 Like "*EndForm1*" = False And temp1 IsNot Nothing
-                        Select Case tempvariable
+                    Dim linekey As Object = Split(currentline, "=")(0)
+                    While currentline Like "*EndForm1*" = False And currentline IsNot Nothing
+                        Select Case linekey
                             Case "CheckBox_filenamelowercase"
                                 ' Only a value equal to "True" checks the box; any other value
                                 ' clears it.
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_filenamelowercase.Checked = True
                                 Else
                                     CheckBox_filenamelowercase.Checked = False
                                 End If
                             Case "CheckBox_filenameuppercase"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_filenameuppercase.Checked = True
                                 Else
                                     CheckBox_filenameuppercase.Checked = False
                                 End If
                             Case "CheckBox_removeallletters"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_removeallletters.Checked = True
                                 Else
                                     CheckBox_removeallletters.Checked = False
                                 End If
                             Case "CheckBox_removeallnumbers"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_removeallnumbers.Checked = True
                                 Else
                                     CheckBox_removeallnumbers.Checked = False
                                 End If
                             Case "CheckBox_removeallspaces"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_removeallspaces.Checked = True
                                 Else
                                     CheckBox_removeallspaces.Checked = False
                                 End If
                             Case "CheckBox_removeallsymbols"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_removeallsymbols.Checked = True
                                 Else
                                     CheckBox_removeallsymbols.Checked = False
                                 End If
                             Case "Checkbox_filetrimleft"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimleft.Checked = True
                                 Else
                                     Checkbox_filetrimleft.Checked = False
                                 End If
                             Case "Checkbox_filetrimleft2"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimleft2.Checked = True
                                 Else
                                     Checkbox_filetrimleft2.Checked = False
                                 End If
                             Case "Checkbox_filetrimright"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimright.Checked = True
                                 Else
                                     Checkbox_filetrimright.Checked = False
                                 End If
                             Case "Checkbox_filetrimright2"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimright2.Checked = True
                                 Else
                                     Checkbox_filetrimright2.Checked = False
                                 End If
                             Case "NumericUpDown_trimleft"
-                                NumericUpDown_trimleft.Text = Split(temp1, "=")(1)
+                                NumericUpDown_trimleft.Text = Split(currentline, "=")(1)
                             Case "NumericUpDown_trimright"
-                                NumericUpDown_trimright.Text = Split(temp1, "=")(1)
+                                NumericUpDown_trimright.Text = Split(currentline, "=")(1)
                             Case "CheckBox_conslettercase"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_conslettercase.Checked = True
                                 Else
                                     CheckBox_conslettercase.Checked = False
                                 End If
                             Case "CheckBox_conslettercase2"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_conslettercase2.Checked = True
                                 Else
                                     CheckBox_conslettercase2.Checked = False
                                 End If
                             Case "CheckBox_addspace1"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_addspace1.Checked = True
                                 Else
                                     CheckBox_addspace1.Checked = False
                                 End If
                             Case "CheckBox_addspace2"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_addspace2.Checked = True
                                 Else
                                     CheckBox_addspace2.Checked = False
                                 End If
                             Case "CheckBox_custombeginningstring"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_custombeginningstring.Checked = True
                                 Else
                                     CheckBox_custombeginningstring.Checked = False
                                 End If
                             Case "TextBox_Beginning_String"
-                                TextBox_Beginning_String.Text = Split(temp1, "=")(1)
+                                TextBox_Beginning_String.Text = Split(currentline, "=")(1)
                             Case "CheckBox_useconsnumsb4file"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_useconsnumsb4file.Checked = True
                                 Else
                                     CheckBox_useconsnumsb4file.Checked = False
                                 End If
                             Case "CheckBox_useconslettersb4file"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_useconslettersb4file.Checked = True
                                 Else
                                     CheckBox_useconslettersb4file.Checked = False
                                 End If
                             Case "NumericUpDown_beginconsecwithnum1"
-                                NumericUpDown_beginconsecwithnum1.Text = Split(temp1, "=")(1)
+                                NumericUpDown_beginconsecwithnum1.Text = Split(currentline, "=")(1)
                             Case "NumericUpDown_padbeginningnums"
-                                NumericUpDown_padbeginningnums.Text = Split(temp1, "=")(1)
+                                NumericUpDown_padbeginningnums.Text = Split(currentline, "=")(1)
                             Case "CheckBox_customendstring"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_customendstring.Checked = True
                                 Else
                                     CheckBox_customendstring.Checked = False
                                 End If
                             Case "TextBox_End_String"
-                                TextBox_End_String.Text = Split(temp1, "=")(1)
+                                TextBox_End_String.Text = Split(currentline, "=")(1)
                             Case "CheckBox_useconsnumsafterfile"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_useconsnumsafterfile.Checked = True
                                 Else
                                     CheckBox_useconsnumsafterfile.Checked = False
                                 End If
                             Case "CheckBox_useconslettersafterfile"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_useconslettersafterfile.Checked = True
                                 Else
                                     CheckBox_useconslettersafterfile.Checked = False
                                 End If
                             Case "NumericUpDown_beginconsecwithnum2"
-                                NumericUpDown_beginconsecwithnum2.Text = Split(temp1, "=")(1)
+                                NumericUpDown_beginconsecwithnum2.Text = Split(currentline, "=")(1)
                             Case "NumericUpDown_padendingnums"
-                                NumericUpDown_padendingnums.Text = Split(temp1, "=")(1)
+                                NumericUpDown_padendingnums.Text = Split(currentline, "=")(1)
                             Case "CheckBox_replaceentirefilename"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_replaceentirefilename.Checked = True
                                 Else
                                     CheckBox_replaceentirefilename.Checked = False
@@ -261,63 +261,63 @@ Partial Public Class Form1
                             ' read, "=" included. The marker may sit anywhere in its line. The
                             ' read at the end of the outer loop then moves past the marker.
                             Case "[LISTBOXREPLACE1]"
-                                Dim tempstr3 As String = temp0.readline
-                                While Not tempstr3 Like "*ENDLISTBOXREPLACE1*"
-                                    ListBox_Replacechars1.Items.Add(tempstr3)
-                                    tempstr3 = temp0.readline
+                                Dim replacecharsline As String = settingsreader.readline
+                                While Not replacecharsline Like "*ENDLISTBOXREPLACE1*"
+                                    ListBox_Replacechars1.Items.Add(replacecharsline)
+                                    replacecharsline = settingsreader.readline
                                 End While
                             Case "[LISTBOXREPLACE2]"
-                                Dim tempstr4 As String = temp0.readline
-                                While Not tempstr4 Like "*ENDLISTBOXREPLACE2*"
-                                    ListBox_replacementextensions.Items.Add(tempstr4)
-                                    tempstr4 = temp0.readline
+                                Dim replaceextensionline As String = settingsreader.readline
+                                While Not replaceextensionline Like "*ENDLISTBOXREPLACE2*"
+                                    ListBox_replacementextensions.Items.Add(replaceextensionline)
+                                    replaceextensionline = settingsreader.readline
                                 End While
                             Case "Checkbox_filetrimleft"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimleft.Checked = True
                                 Else
                                     Checkbox_filetrimleft.Checked = False
                                 End If
                             Case "Checkbox_filetrimleft2"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimleft2.Checked = True
                                 Else
                                     Checkbox_filetrimleft2.Checked = False
                                 End If
                             Case "Checkbox_filetrimright"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimright.Checked = True
                                 Else
                                     Checkbox_filetrimright.Checked = False
                                 End If
                             Case "Checkbox_filetrimright2"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     Checkbox_filetrimright2.Checked = True
                                 Else
                                     Checkbox_filetrimright2.Checked = False
                                 End If
                             Case "NumericUpDown_trimleft"
-                                NumericUpDown_trimleft.Text = Split(temp1, "=")(1)
+                                NumericUpDown_trimleft.Text = Split(currentline, "=")(1)
                             Case "NumericUpDown_trimright"
-                                NumericUpDown_trimright.Text = Split(temp1, "=")(1)
+                                NumericUpDown_trimright.Text = Split(currentline, "=")(1)
                             Case "NumericUpDown_trimstart"
-                                NumericUpDown_trimstart.Text = Split(temp1, "=")(1)
+                                NumericUpDown_trimstart.Text = Split(currentline, "=")(1)
                             Case "NumericUpDown_trimstart2"
-                                NumericUpDown_trimstart2.Text = Split(temp1, "=")(1)
+                                NumericUpDown_trimstart2.Text = Split(currentline, "=")(1)
                             Case "CheckBox_applyfileattributes"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_applyfileattributes.Checked = True
                                 Else
                                     CheckBox_applyfileattributes.Checked = False
                                 End If
                             Case "CheckBox_fileattributehide"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_fileattributehide.Checked = True
                                 Else
                                     CheckBox_fileattributehide.Checked = False
                                 End If
                             Case "CheckBox_fileattributereadonly"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_fileattributereadonly.Checked = True
                                 Else
                                     CheckBox_fileattributereadonly.Checked = False
@@ -327,17 +327,17 @@ Partial Public Class Form1
                                 ' culture. Dates written under another date format may fail to
                                 ' convert, or may be read with day and month swapped. A date
                                 ' outside the picker's MinDate and MaxDate throws.
-                                DateTimePicker_filecreated.Value = Split(temp1, "=")(1)
+                                DateTimePicker_filecreated.Value = Split(currentline, "=")(1)
                             Case "DateTimePicker_filemodified"
-                                DateTimePicker_filemodified.Value = Split(temp1, "=")(1)
+                                DateTimePicker_filemodified.Value = Split(currentline, "=")(1)
                             Case "CheckBox_filecreateddate"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_filecreateddate.Checked = True
                                 Else
                                     CheckBox_filecreateddate.Checked = False
                                 End If
                             Case "CheckBox_filemodifieddate"
-                                If Split(temp1, "=")(1) = "True" Then
+                                If Split(currentline, "=")(1) = "True" Then
                                     CheckBox_filemodifieddate.Checked = True
                                 Else
                                     CheckBox_filemodifieddate.Checked = False
@@ -345,18 +345,18 @@ Partial Public Class Form1
                         End Select
                         ' The key is recomputed for every new line. The loop ends at a line
                         ' containing "EndForm1", or at the end of the file.
-                        temp1 = temp0.readline
-                        tempvariable = Split(temp1, "=")(0)
+                        currentline = settingsreader.readline
+                        linekey = Split(currentline, "=")(0)
                     End While
                 End If
             Else
                 ' A first line without PRSAVEDATA leaves the lists and folder boxes cleared. The
                 ' other settings are untouched.
-                temp0.close()
+                settingsreader.close()
                 MsgBox("File Format is incorrect Renamer Cannot read this file." & vbCr & filenametoopen, MsgBoxStyle.Critical)
                 GoTo messiness
             End If
-            temp0.close()
+            settingsreader.close()
             ListView1.Focus()
             Populate_listbox2()
         Else
@@ -366,7 +366,7 @@ Partial Public Class Form1
 ' header and through On Error, which closes the file and tells the user.
 endsub1:
 messiness:
-        If temp0 IsNot Nothing Then temp0.close()
+        If settingsreader IsNot Nothing Then settingsreader.close()
         If Err.Number <> 0 Then MsgBox("File Format is incorrect Renamer Cannot read this file." & vbCr & filenametoopen & vbCr & Err.Description, MsgBoxStyle.Critical)
         autopopulatelistbox2 = True
         If ListView1.Items.Count < 0 Then
