@@ -55,7 +55,6 @@ Partial Public Class Form1
             Destination_dir_location_save()
 
             ListView2.Focus()
-            Dim nbiga As Boolean = False
             '###############################################
             '#############################################
 
@@ -102,9 +101,7 @@ Partial Public Class Form1
                     For Each item In ListView1.Items
                         StatusLabel.Text = "Generating sample foldernames < " & item.text & " >"
                         StatusStrip1.Refresh()
-                        Dim foldernameprime As Object = Rename_File_string(item.text)
-
-                        Dim foldername As Object = foldernameprime
+                        Dim foldername As Object = Rename_File_string(item.text)
                         'PAD CONS NUMS BEGINING ##############################################################
                         If (CheckBox_useconsnumsb4file.Checked = True) Or (CheckBox_useconslettersb4file.Checked = True) Then
                             If CheckBox_useconsnumsb4file.Checked = True Then
@@ -186,13 +183,13 @@ Partial Public Class Form1
                                         If CheckBox_filecreateddate.Checked = True Then
                                             ' A planned date replaces the source value, in local
                                             ' time like the source list.
-                                            addedentry.SubItems.Add(CStr(DateTimePicker_filecreated.Value.ToString))
+                                            addedentry.SubItems.Add(DateTimePicker_filecreated.Value.ToString)
                                         Else
                                             addedentry.SubItems.Add(ListView1.Items(addedentry.Index).SubItems(colm.Index).Text)
                                         End If
                                     Case "Modified"
                                         If CheckBox_filemodifieddate.Checked = True Then
-                                            addedentry.SubItems.Add(CStr(DateTimePicker_filemodified.Value.ToString))
+                                            addedentry.SubItems.Add(DateTimePicker_filemodified.Value.ToString)
                                         Else
                                             addedentry.SubItems.Add(ListView1.Items(addedentry.Index).SubItems(colm.Index).Text)
                                         End If
@@ -405,27 +402,27 @@ Partial Public Class Form1
     ''' nothing is flagged.
     ''' </summary>
     Public Function testforexistingfilenames() As Object
-        Dim av1 As New List(Of Integer)
+        Dim problemrows As New List(Of Integer)
         ToolStripProgressBar1.Value = 0
         ToolStripProgressBar1.Visible = True
         ToolStripProgressBar1.Maximum = ListView2.Items.Count
         StatusLabel.Text = "Testing for existing names."
         StatusStrip1.Refresh()
-        For Each av As Object In ListView2.Items
+        For Each row As Object In ListView2.Items
             If My.Settings.FILEMODE = True Then
-                If My.Computer.FileSystem.FileExists(ComboBox_Destination_dir.Text & "\" & av.text) = True Then
-                    av1.Add(ListView2.Items.IndexOf(av))
+                If My.Computer.FileSystem.FileExists(ComboBox_Destination_dir.Text & "\" & row.text) = True Then
+                    problemrows.Add(ListView2.Items.IndexOf(row))
                 End If
             ElseIf My.Settings.FOLDERMODE = True Then
-                If My.Computer.FileSystem.DirectoryExists(ComboBox_Destination_dir.Text & "\" & av.text) = True Then
-                    av1.Add(ListView2.Items.IndexOf(av))
+                If My.Computer.FileSystem.DirectoryExists(ComboBox_Destination_dir.Text & "\" & row.text) = True Then
+                    problemrows.Add(ListView2.Items.IndexOf(row))
                 End If
             End If
             ToolStripProgressBar1.Increment(1)
         Next
         ToolStripProgressBar1.Value = 0
         ToolStripProgressBar1.Visible = False
-        Return av1
+        Return problemrows
     End Function
 
     ''' <summary>
@@ -434,54 +431,54 @@ Partial Public Class Form1
     ''' empty names are skipped because they are reported separately.
     ''' </summary>
     Public Function testforsamefilenames() As Object
-        Dim av1 As New List(Of Integer)
+        Dim problemrows As New List(Of Integer)
         ToolStripProgressBar1.Value = 0
         ToolStripProgressBar1.Visible = True
         ToolStripProgressBar1.Maximum = ListView2.Items.Count
         StatusLabel.Text = "Testing for same filenames."
         StatusStrip1.Refresh()
-        ' av2 holds each name the first time it is seen, and av4 holds that row's index at the
-        ' same position.
-        Dim av2 As New List(Of String)
-        Dim av4 As New List(Of Integer)
-        Dim av3 As ListViewItem
-        For Each av3 In ListView2.Items
-            If av3.Text <> String.Empty Then
-                If av2.Contains(av3.Text) = False Then
-                    av2.Add(av3.Text)
-                    av4.Add(av3.Index)
+        ' seennames holds each name the first time it is seen, and seenrows holds that row's index
+        ' at the same position.
+        Dim seennames As New List(Of String)
+        Dim seenrows As New List(Of Integer)
+        Dim row As ListViewItem
+        For Each row In ListView2.Items
+            If row.Text <> String.Empty Then
+                If seennames.Contains(row.Text) = False Then
+                    seennames.Add(row.Text)
+                    seenrows.Add(row.Index)
                 Else
                     ' The first occurrence is added only once, however many repeats follow.
-                    If av1.Contains(av4(av2.IndexOf(av3.Text))) = False Then av1.Add(av4(av2.IndexOf(av3.Text)))
-                    If av1.Contains(av3.Index) = False Then av1.Add(av3.Index)
+                    If problemrows.Contains(seenrows(seennames.IndexOf(row.Text))) = False Then problemrows.Add(seenrows(seennames.IndexOf(row.Text)))
+                    If problemrows.Contains(row.Index) = False Then problemrows.Add(row.Index)
                 End If
             End If
             ToolStripProgressBar1.Increment(1)
         Next
         ToolStripProgressBar1.Value = 0
         ToolStripProgressBar1.Visible = False
-        Return av1
+        Return problemrows
     End Function
 
     ''' <summary>
     ''' Only a zero-length name counts as empty. A name of only spaces is not flagged here.
     ''' </summary>
     Public Function testforemptyfilenames() As Object
-        Dim av1 As New List(Of Integer)
+        Dim problemrows As New List(Of Integer)
         ToolStripProgressBar1.Value = 0
         ToolStripProgressBar1.Visible = True
         ToolStripProgressBar1.Maximum = ListView2.Items.Count
         StatusLabel.Text = "Testing for empty names."
         StatusStrip1.Refresh()
-        For Each av As Object In ListView2.Items
-            If av.text = String.Empty Then
-                av1.Add(ListView2.Items.IndexOf(av))
+        For Each row As Object In ListView2.Items
+            If row.text = String.Empty Then
+                problemrows.Add(ListView2.Items.IndexOf(row))
             End If
             ToolStripProgressBar1.Increment(1)
         Next
         ToolStripProgressBar1.Value = 0
         ToolStripProgressBar1.Visible = False
-        Return av1
+        Return problemrows
     End Function
 
 

@@ -306,8 +306,8 @@ Partial Public Class Form1
         If SplitButton_consnumbers1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
             ' The padding text must hold a whole number of at least 1, so 3 gives 001.ext and a
             ' preview like [Filename001.ext].
-            Dim tx2 As Integer = CDbl(textboxquickrenamepadding.Text) - 1
-            extensionn = StrDup(tx2, "0") & "1.ext"
+            Dim zerocount As Integer = CDbl(textboxquickrenamepadding.Text) - 1
+            extensionn = StrDup(zerocount, "0") & "1.ext"
         ElseIf SplitButton_consletters1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
 
 
@@ -397,7 +397,7 @@ Partial Public Class Form1
             ' History is stored newest first as one string joined with question marks, which
             ' cannot appear in a Windows path.
             For Each tempsstr As String In Split(histstr, "?")
-                histlist.Add(tempsstr.ToString)
+                histlist.Add(tempsstr)
             Next
 
             ' The match ignores case, so a folder already in the history is not added again.
@@ -430,7 +430,7 @@ Partial Public Class Form1
 
         Else
             For Each tempsstr As String In Split(histstr, "?")
-                histlist.Add(tempsstr.ToString)
+                histlist.Add(tempsstr)
             Next
 
             ' Same rules as the source history: case-insensitive match and the newest entry goes

@@ -167,18 +167,18 @@ Partial Public Class Form1
     Private Sub treeviewstatusupdate(ByVal nodeforinfo As System.Windows.Forms.TreeNode)
         Me.TextBox_treeviewinfo.Clear()
         If Not nodeforinfo.Tag = Nothing Then
-            Dim tsupatl As String = nodeforinfo.Tag
+            Dim nodepath As String = nodeforinfo.Tag
             Dim folders As ReadOnlyCollection(Of String) = Nothing
             Dim files As ReadOnlyCollection(Of String) = Nothing
 
             ' Folders and files are read in separate Try blocks so that one failing listing does
             ' not block the other. A failed listing leaves its collection as Nothing.
             Try
-                folders = My.Computer.FileSystem.GetDirectories(tsupatl)
+                folders = My.Computer.FileSystem.GetDirectories(nodepath)
             Catch ex As Exception
             End Try
             Try
-                files = My.Computer.FileSystem.GetFiles(tsupatl)
+                files = My.Computer.FileSystem.GetFiles(nodepath)
                 If files.Count > 0 Then
                     Me.treeviewstatuslabel.Text = files.Count & " Files found"
                 Else

@@ -179,14 +179,14 @@ Partial Public Class Form1
                 If LCase(myInfo.Attributes.ToString) Like "*readonly*" Then
                     'Do nothing
                 Else
-                    SetAttr(fname, GetAttr(fname) + &H1)
+                    SetAttr(fname, GetAttr(fname) + vbReadOnly)
                     If My.Settings.LOGATTRIBUTECHANGES Then
                         logitem("Read-Only attribute applied: [" & fname & "]")
                     End If
                 End If
             Else
                 If LCase(myInfo.Attributes.ToString) Like "*readonly*" Then
-                    SetAttr(fname, GetAttr(fname) - &H1)
+                    SetAttr(fname, GetAttr(fname) - vbReadOnly)
                     If My.Settings.LOGATTRIBUTECHANGES Then
                         logitem("Read-Only attribute removed: [" & fname & "]")
                     End If
@@ -209,14 +209,14 @@ Partial Public Class Form1
                 If LCase(myInfo.Attributes.ToString) Like "*hidden*" Then
                     'Do nothing
                 Else
-                    SetAttr(fname, GetAttr(fname) + &H2)
+                    SetAttr(fname, GetAttr(fname) + vbHidden)
                     If My.Settings.LOGATTRIBUTECHANGES Then
                         logitem("Hidden attribute applied: [" & fname & "]")
                     End If
                 End If
             Else
                 If LCase(myInfo.Attributes.ToString) Like "*hidden*" Then
-                    SetAttr(fname, GetAttr(fname) - &H2)
+                    SetAttr(fname, GetAttr(fname) - vbHidden)
                     If My.Settings.LOGATTRIBUTECHANGES Then
                         logitem("Hidden attribute removed: [" & fname & "]")
                     End If
@@ -239,14 +239,14 @@ Partial Public Class Form1
                 If LCase(myInfo.Attributes.ToString) Like "*system*" Then
                     'Do nothing
                 Else
-                    SetAttr(fname, GetAttr(fname) + &H4)
+                    SetAttr(fname, GetAttr(fname) + vbSystem)
                     If My.Settings.LOGATTRIBUTECHANGES Then
                         logitem("System attribute applied: [" & fname & "]")
                     End If
                 End If
             Else
                 If LCase(myInfo.Attributes.ToString) Like "*system*" Then
-                    SetAttr(fname, GetAttr(fname) - &H4)
+                    SetAttr(fname, GetAttr(fname) - vbSystem)
                     If My.Settings.LOGATTRIBUTECHANGES Then
                         logitem("System attribute removed: [" & fname & "]")
                     End If
@@ -338,7 +338,7 @@ Partial Public Class Form1
                     ' The strip is refreshed so each file name is painted before the slow
                     ' thumbnail or detail work that follows.
                     StatusStrip1.Refresh()
-                    Dim ttoolstip As String = Nothing
+                    Dim itemhover As String = Nothing
                     ' Thumbnails are built only in the first view mode and only while Timer2 is
                     ' not running.
                     If comboboxlistviewtype.SelectedIndex = 0 And Timer2.Enabled = False Then
@@ -353,18 +353,17 @@ Partial Public Class Form1
                             ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(myInfo.Name), myImage)
                             ' Sizes are in units of 1000 bytes rounded to two places; 1536 bytes
                             ' shows as 1.54KB.
-                            ttoolstip = "File size = " & Math.Round(myInfo.Length / 1000, 2).ToString & "KB" & vbCr & vbCr & "Image Properties:" & vbCr & "Width = " & mybmp.Width.ToString & vbCr & "Height = " & mybmp.Height.ToString & vbCr & "Horizontal Resolution = " & mybmp.HorizontalResolution.ToString & " dpi" & vbCr & "Verticall Resolution = " & mybmp.VerticalResolution.ToString & " dpi" & vbCr
+                            itemhover = "File size = " & Math.Round(myInfo.Length / 1000, 2).ToString & "KB" & vbCr & vbCr & "Image Properties:" & vbCr & "Width = " & mybmp.Width.ToString & vbCr & "Height = " & mybmp.Height.ToString & vbCr & "Horizontal Resolution = " & mybmp.HorizontalResolution.ToString & " dpi" & vbCr & "Verticall Resolution = " & mybmp.VerticalResolution.ToString & " dpi" & vbCr
                             ' Releases the image file, which the Bitmap keeps open while alive.
                             mybmp.Dispose()
                         Catch
                             'Show Question Icon (For no thumbnail)
                             ImageListfiles1.Images.Add(item.ImageKey, My.Resources.Question)
                         End Try
-                        item.ToolTipText = ttoolstip
+                        item.ToolTipText = itemhover
                     ElseIf comboboxlistviewtype.SelectedIndex = 1 Then
-                        Dim myCurrentHeaders As ListView.ColumnHeaderCollection = ListView1.Columns
                         Dim myColHeader As ColumnHeader = Nothing
-                        For Each myColHeader In myCurrentHeaders
+                        For Each myColHeader In ListView1.Columns
                             Select Case myColHeader.Text
                                 Case "Size"
                                     item.SubItems(myColHeader.Index).Text = Math.Round(myInfo.Length / 1000, 2).ToString & " KB"

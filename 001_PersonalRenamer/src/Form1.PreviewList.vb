@@ -64,8 +64,6 @@ Partial Public Class Form1
             Destination_dir_location_save()
 
             ListView2.Focus()
-            'convert precent to 100
-            Dim percent100 As Boolean = False
 
             Dim strbeginspace As String
             Dim strendingspace As String
@@ -113,13 +111,13 @@ Partial Public Class Form1
 
                         ' The rename rules are applied to the original name first. Counters and
                         ' spaces are added to that result.
-                        Dim str4fileex2s As Object = Rename_File_string(objitmListview1.text)
+                        Dim strnewfilename As Object = Rename_File_string(objitmListview1.text)
 
 
                         Dim strextension As Object
                         'CALC file EXTENSION
                         Try
-                            strextension = My.Computer.FileSystem.GetFileInfo(str4fileex2s).Extension
+                            strextension = My.Computer.FileSystem.GetFileInfo(strnewfilename).Extension
                         Catch ex As Exception
                             strextension = ""
                         End Try
@@ -127,7 +125,7 @@ Partial Public Class Form1
                         ' This is the name without its extension, so counters go between the name
                         ' and the extension. If GetFileInfo fails, the extension is "" and the
                         ' whole name is used.
-                        Dim strfileex As Object = Microsoft.VisualBasic.Left(str4fileex2s, Len(str4fileex2s) - Len(strextension))
+                        Dim strfileex As Object = Microsoft.VisualBasic.Left(strnewfilename, Len(strnewfilename) - Len(strextension))
                         If CheckBox_useconsnumsb4file.Checked = True Or CheckBox_useconslettersb4file.Checked = True Then
                             If CheckBox_useconsnumsb4file.Checked = True Then
                                 ' Pads with zeros up to the set width. For example, width 3 and
@@ -205,9 +203,7 @@ Partial Public Class Form1
                             ' Subitems are added in ListView2 column order and read from ListView1
                             ' at the same column index, so both lists must share the same column
                             ' layout. Headers with no Case here add no subitem.
-                            Dim listview1colhed As ListView.ColumnHeaderCollection = ListView2.Columns
-                            Dim counterreplacelistview2andcolumnindex As Integer = 0
-                            For Each items As ColumnHeader In listview1colhed
+                            For Each items As ColumnHeader In ListView2.Columns
                                 Select Case items.Text
                                     Case "Size"
                                         holderlistview2itm.SubItems.Add(ListView1.Items(holderlistview2itm.Index).SubItems(items.Index).Text)
@@ -303,7 +299,7 @@ Partial Public Class Form1
                         If My.Settings.showsystemitems = False Then filesloadedfiltersstringmsgstatusstrip = filesloadedfiltersstringmsgstatusstrip & ", System files not shown"
                         StatusLabel.Text = filesloadedfiltersstringmsgstatusstrip
                     ElseIf filesinsourcefoldercount = 0 Then
-                        StatusLabel.Text = "0 files in " & Chr(34) & ComboBox_Source_Dir.Text & Chr(34)
+                        StatusLabel.Text = "0 files in " & ControlChars.Quote & ComboBox_Source_Dir.Text & ControlChars.Quote
                     End If
 
 

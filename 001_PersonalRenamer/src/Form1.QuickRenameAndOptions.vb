@@ -18,8 +18,7 @@ Partial Public Class Form1
             Next
         End If
         If ListView1.SelectedItems.Count > 0 Then
-            Dim thefiles As New List(Of String)
-            Dim thefiles2 As New List(Of String)
+            Dim nameparts As New List(Of String)
             Dim errors = 0
             Dim eventfired As Boolean = False
             Dim newname As String
@@ -38,30 +37,31 @@ Partial Public Class Form1
             ' Retries after a name conflict do not increment the progress bar, so it still ends at
             ' this count.
             Dim max As Integer = ListView1.SelectedItems.Count
-            ' i2 is the single counter used for numbers, letters and conflict suffixes. It starts
-            ' at 1, advances once per item, and also advances on each conflict retry. Later items
-            ' therefore continue from the bumped value.
-            Dim i2 As Integer = 1
+            ' counter serves numbers, letters and conflict suffixes alike. It starts at 1, advances
+            ' once per item, and also advances on each conflict retry. Later items therefore
+            ' continue from the bumped value.
+            Dim counter As Integer = 1
             For Each item In ListView1.SelectedItems
-' A conflict retry jumps back here for the same item and rebuilds the whole name with the next i2.
+' A conflict retry jumps back here for the same item and rebuilds the whole name with the next
+' counter.
 nextname:
                 ' Paths are built by plain concatenation, so the source directory text must
                 ' already end with a separator.
                 Dim oldfilename As String = ComboBox_Source_Dir.Text & item.text
                 ' Index 0 is the part the case and custom-text options act on. Index 1 is kept and
                 ' always ends the new name, with any number or letter placed directly before it.
-                thefiles = split_filename(item.text)
-                Dim file As String = thefiles.Item(1)
+                nameparts = split_filename(item.text)
+                Dim ending As String = nameparts.Item(1)
                 ' Replacing the filename drops index 0 completely, so the case options have
                 ' nothing to act on.
                 If button_quickreplacefilename.Checked Then
                     newname = ""
                 Else
-                    newname = thefiles.Item(0)
+                    newname = nameparts.Item(0)
                     If Buttonquickrenamelcase.Checked Then
-                        newname = LCase(thefiles.Item(0))
+                        newname = LCase(nameparts.Item(0))
                     ElseIf Buttonquickrenameucase.Checked Then
-                        newname = UCase(thefiles.Item(0))
+                        newname = UCase(nameparts.Item(0))
                     End If
                 End If
                 ' Custom text is added where the checked menu item places it. When the filename is
@@ -77,34 +77,35 @@ nextname:
                     ' The padding text is converted implicitly. A non-numeric value throws here,
                     ' outside the Try below, and stops the whole run.
                     Dim pad As Integer = textboxquickrenamepadding.Text
-                    ' Zeros are added only up to the requested width. With pad 3 and i2 7 the
-                    ' prefix is "007". With pad 2 and i2 123 it stays "123".
-                    If pad > Len(i2.ToString) Then
-                        file = StrDup(pad - Len(i2.ToString), "0") & i2.ToString & file
+                    ' Zeros are added only up to the requested width. With pad 3 and counter 7
+                    ' the prefix is "007". With pad 2 and counter 123 it stays "123".
+                    If pad > Len(counter.ToString) Then
+                        ending = StrDup(pad - Len(counter.ToString), "0") & counter.ToString & ending
                     Else
-                        file = i2.ToString & file
+                        ending = counter.ToString & ending
                     End If
                 ElseIf SplitButton_consletters1.DisplayStyle = ToolStripItemDisplayStyle.ImageAndText Then
                     ' If neither case item is checked, no letter is added in letters mode.
                     If UcaseToolStripMenuItem.Checked Then
-                        file = UCase(itl(i2)) & file
+                        ending = UCase(itl(counter)) & ending
                     ElseIf LcaseToolStripMenuItem.Checked Then
-                        file = LCase(itl(i2)) & file
+                        ending = LCase(itl(counter)) & ending
                     End If
                 Else
                     ' With no numbering mode active, a suffix is added only when the plain name
-                    ' already exists. For i2 2 the suffix is " (2) ", followed by the kept part.
-                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & newname & file) Then
-                        file = " (" & i2.ToString & ") " & file
+                    ' already exists. For counter 2 the suffix is " (2) ", followed by the kept
+                    ' part.
+                    If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & newname & ending) Then
+                        ending = " (" & counter.ToString & ") " & ending
                     End If
                 End If
-                newname = newname & file
+                newname = newname & ending
 checknewname:
                 If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & newname) Then
                     ' With this setting on, conflicts are never logged. The item is retried with
                     ' increasing counters until a free name is found.
                     If My.Settings.quickrenamenevergiveup Then
-                        i2 += 1
+                        counter += 1
                         GoTo nextname
                     End If
                     ' A conflict marks the item and logs both names, but leaves the file
@@ -144,7 +145,7 @@ checknewname:
                 End If
                 ' The counter advances whether or not the rename succeeded, so numbering follows
                 ' each item's position in the selection.
-                i2 += 1
+                counter += 1
                 ToolStripProgressBar1.Increment(1)
             Next
             ' The selection is cleared only when conflicts occurred. The red items then stand out.

@@ -5,7 +5,7 @@ Partial Public Class Form1
         If ListView1.Items.Count > 0 Then
             ToolStripProgressBar1.Visible = True
             ToolStripProgressBar1.Maximum = ListView2.Items.Count
-            Dim ORIGNALFILENAMEORNAME As String
+            Dim NEWFILENAMEORNAME As String
             Dim RENAMEDFILEORNAME As String
             Dim totalitemscount As Integer = ListView2.Items.Count
             'Main copy rename move function ************************************************
@@ -13,10 +13,10 @@ Partial Public Class Form1
                 For Each item In ListView1.Items
                     ' ListView2 holds the new name at the same index as the original name in
                     ' ListView1, so both lists must stay the same length and order.
-                    ORIGNALFILENAMEORNAME = ListView2.Items(ListView1.Items.IndexOf(item)).Text
+                    NEWFILENAMEORNAME = ListView2.Items(ListView1.Items.IndexOf(item)).Text
                     ' Directory texts are joined to names directly, so each must end with a path
                     ' separator.
-                    RENAMEDFILEORNAME = ComboBox_Destination_dir.Text & ORIGNALFILENAMEORNAME
+                    RENAMEDFILEORNAME = ComboBox_Destination_dir.Text & NEWFILENAMEORNAME
                     ' Skipped when the new name equals the old one or the target already exists,
                     ' so an existing file is never overwritten.
                     If Not item.Text = ListView2.Items(ListView1.Items.IndexOf(item)).Text And Not If(My.Settings.FOLDERMODE, My.Computer.FileSystem.DirectoryExists(RENAMEDFILEORNAME), My.Computer.FileSystem.FileExists(RENAMEDFILEORNAME)) Then
@@ -44,7 +44,7 @@ Partial Public Class Form1
                     End If
                     ' Dates and attributes go to the renamed file, or to the file itself when its name
                     ' stays as it was, never to another file already holding the new name.
-                    If item.Text = ORIGNALFILENAMEORNAME Or Not My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.Text) Then applyattributestofile(RENAMEDFILEORNAME)
+                    If item.Text = NEWFILENAMEORNAME Or Not My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.Text) Then applyattributestofile(RENAMEDFILEORNAME)
                     ToolStripProgressBar1.Increment(1)
                     ' The count is read back from the label text, so it must start with a number,
                     ' e.g. "4 Files Processed" becomes "5 Files Processed".
@@ -55,8 +55,8 @@ Partial Public Class Form1
                 Next
             Else
                 For Each item In ListView1.Items
-                    ORIGNALFILENAMEORNAME = ListView2.Items(ListView1.Items.IndexOf(item)).Text
-                    RENAMEDFILEORNAME = ComboBox_Destination_dir.Text & ORIGNALFILENAMEORNAME
+                    NEWFILENAMEORNAME = ListView2.Items(ListView1.Items.IndexOf(item)).Text
+                    RENAMEDFILEORNAME = ComboBox_Destination_dir.Text & NEWFILENAMEORNAME
                     ' Copy or move needs an existing source and a free target; otherwise the file
                     ' is only logged as skipped.
                     If If(My.Settings.FOLDERMODE, My.Computer.FileSystem.DirectoryExists(ComboBox_Source_Dir.Text & item.Text) And Not My.Computer.FileSystem.DirectoryExists(RENAMEDFILEORNAME), My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.Text) And Not My.Computer.FileSystem.FileExists(RENAMEDFILEORNAME)) Then
@@ -160,7 +160,7 @@ Partial Public Class Form1
                 If CheckBox_removeallsymbols.Checked = True Then
                     filenamestring = remove_all_symbols(filenamestring)
                 End If
-                Dim trimmedstringa = Nothing
+                Dim trimmedstring = Nothing
                 If Checkbox_filetrimleft.Checked = True Or Checkbox_filetrimleft2.Checked = True Or Checkbox_filetrimright.Checked = True Or Checkbox_filetrimright2.Checked = True Then
                     ' The left trim runs only when its count is above zero; a start count alone
                     ' does nothing.
@@ -168,7 +168,7 @@ Partial Public Class Form1
                         If NumericUpDown_trimstart.Value > 0 Then
                             ' The first NumericUpDown_trimstart characters are held aside so the
                             ' trim cannot touch them, and are put back afterwards.
-                            trimmedstringa = Mid(filenamestring, 1, NumericUpDown_trimstart.Value)
+                            trimmedstring = Mid(filenamestring, 1, NumericUpDown_trimstart.Value)
                             filenamestring = Mid(filenamestring, NumericUpDown_trimstart.Value + 1)
                         End If
                         If Checkbox_filetrimleft.Checked = True Then
@@ -182,17 +182,17 @@ Partial Public Class Form1
                                 filenamestring = StrReverse(Mid(StrReverse(filenamestring), Len(filenamestring) - NumericUpDown_trimleft.Value + 1))
                             End If
                         End If
-                        If Not trimmedstringa = Nothing Then
-                            ' trimmedstringa is reset so the right trim starts without a held
+                        If Not trimmedstring = Nothing Then
+                            ' trimmedstring is reset so the right trim starts without a held
                             ' part.
-                            filenamestring = trimmedstringa & filenamestring : trimmedstringa = Nothing
+                            filenamestring = trimmedstring & filenamestring : trimmedstring = Nothing
                         End If
                     End If
                     If NumericUpDown_trimright.Value > 0 Then
                         If NumericUpDown_trimstart2.Value > 0 Then
                             ' These are the last characters of the name, held aside and appended
                             ' again after the right trim.
-                            trimmedstringa = StrReverse(Mid(StrReverse(filenamestring), 1, NumericUpDown_trimstart2.Value))
+                            trimmedstring = StrReverse(Mid(StrReverse(filenamestring), 1, NumericUpDown_trimstart2.Value))
                             filenamestring = StrReverse(Mid(StrReverse(filenamestring), NumericUpDown_trimstart2.Value + 1))
                         End If
                         If Checkbox_filetrimright.Checked = True Then
@@ -204,8 +204,8 @@ Partial Public Class Form1
                                 filenamestring = Mid(filenamestring, Len(filenamestring) - NumericUpDown_trimright.Value + 1)
                             End If
                         End If
-                        If Not trimmedstringa = Nothing Then
-                            filenamestring = filenamestring & trimmedstringa : trimmedstringa = Nothing
+                        If Not trimmedstring = Nothing Then
+                            filenamestring = filenamestring & trimmedstring : trimmedstring = Nothing
                         End If
                     End If
                 End If

@@ -9,7 +9,7 @@ Partial Public Class Form1
 #Region " Deletion Section "
 
     Private Sub DeleteSelectedFilesFromMyComputerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteSelectedFilesFromMyComputerToolStripMenuItem.Click
-        Dim refreshlistview1noerror As Boolean = False
+        Dim refreshlistview1onerror As Boolean = False
         Dim refreshlistview2noerror As Boolean = False
 
         If ListView1.SelectedItems.Count > 0 Then
@@ -28,14 +28,14 @@ Partial Public Class Form1
                             ' failure does not stop the other deletions.
                             MsgBox(ex.Message)
                             usefilesinlistview1 = True
-                            refreshlistview1noerror = True
+                            refreshlistview1onerror = True
                         End Try
                     Next
                 End If
             Else
                 ' The answer is upper-cased before matching, so "delete" and any text containing
                 ' DELETE are accepted. Cancel or any other answer deletes nothing.
-                If UCase(InputBox("Are you sure you want to delete the " + ListView1.SelectedItems.Count.ToString + " selected file(s)?" + Chr(13) + "Type DELETE to continue.")) Like "*DELETE*" Then
+                If UCase(InputBox("Are you sure you want to delete the " + ListView1.SelectedItems.Count.ToString + " selected file(s)?" + vbCr + "Type DELETE to continue.")) Like "*DELETE*" Then
                     For Each itm In ListView1.SelectedItems
                         Try
                             My.Computer.FileSystem.DeleteFile(ComboBox_Source_Dir.Text & itm.text)
@@ -44,7 +44,7 @@ Partial Public Class Form1
                         Catch ex As Exception
                             MsgBox(ex.Message)
                             usefilesinlistview1 = True
-                            refreshlistview1noerror = True
+                            refreshlistview1onerror = True
                         End Try
                     Next
                 End If
@@ -52,7 +52,7 @@ Partial Public Class Form1
 
             ' Each list is repopulated only if at least one delete failed (ListView1) or succeeded
             ' (ListView2). With nothing selected, neither list is touched.
-            If refreshlistview1noerror = True Then Populate_listbox1()
+            If refreshlistview1onerror = True Then Populate_listbox1()
             If refreshlistview2noerror = True Then Populate_listbox2()
         End If
     End Sub
@@ -170,7 +170,7 @@ Partial Public Class Form1
             ' Asks only when hidden items are not shown. Declining exits before any attribute is
             ' changed.
             If My.Settings.showhiddenitems = False Then
-                If MsgBox("Hidden file view is set to OFF in the advanced settings menu, these files will" & Chr(13) _
+                If MsgBox("Hidden file view is set to OFF in the advanced settings menu, these files will" & vbCr _
                 & "no longer show up once you apply this setting would you like to continue?", MsgBoxStyle.YesNo) _
                 <> MsgBoxResult.Yes Then Exit Sub
             End If
@@ -198,7 +198,7 @@ Partial Public Class Form1
             ' Asks only when system items are not shown. Declining exits before any attribute is
             ' changed.
             If My.Settings.showsystemitems = False Then
-                If MsgBox("System file view is set to OFF in the advanced settings menu, these files will" & Chr(13) _
+                If MsgBox("System file view is set to OFF in the advanced settings menu, these files will" & vbCr _
                 & "no longer show up once you apply this setting would you like to continue?", MsgBoxStyle.YesNo) _
                 <> MsgBoxResult.Yes Then Exit Sub
             End If

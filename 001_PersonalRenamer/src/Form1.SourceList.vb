@@ -84,7 +84,7 @@ Partial Public Class Form1
 
                 For Each item In ListView1.Items
                     If My.Computer.FileSystem.FileExists(ComboBox_Source_Dir.Text & item.text) Then
-                        filenames_list_wout_fullpath.Add(item.text.ToString)
+                        filenames_list_wout_fullpath.Add(item.text)
                     End If
                 Next
             End If
@@ -98,7 +98,7 @@ Partial Public Class Form1
             Try
                 ' Probe read: an access error surfaces here, before the progress bar is shown. The
                 ' result is not used.
-                Dim dummy_string = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text)
+                My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text)
             Catch ex As Exception
                 MsgBox(ex.Message)
                 DisableRenameStart("Access to """ & ComboBox_Source_Dir.Text & """ was denied.")
@@ -115,7 +115,6 @@ Partial Public Class Form1
             Else
                 ToolStripProgressBar1.Maximum = My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text).Count
             End If
-            Dim di As System.IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             For Each FileName As String In My.Computer.FileSystem.GetFiles(ComboBox_Source_Dir.Text)
                 If usefilesinlistview1 = True And filenames_list_wout_fullpath.Contains(My.Computer.FileSystem.GetName(FileName)) = False Then
                     Continue For
@@ -143,7 +142,7 @@ Partial Public Class Form1
                         Dim cb As New Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
                         Dim imsize As Size = My.Settings.fileimagesize
                         Try
-                            Dim bmpimage As New Bitmap(FileName.ToString)
+                            Dim bmpimage As New Bitmap(FileName)
 
                             Dim displayimage As Image = bmpimage.GetThumbnailImage(imsize.Width, imsize.Height, cb, IntPtr.Zero)
                             ImageListfiles1.Images.Add(My.Computer.FileSystem.GetName(FileName), displayimage)
@@ -174,12 +173,11 @@ Partial Public Class Form1
                     lsvi1.ToolTipText = itemhover
 
                     If comboboxlistviewtype.SelectedIndex = 1 Then
-                        Dim collection As ListView.ColumnHeaderCollection = ListView1.Columns
                         Dim col As ColumnHeader = Nothing
                         ' One subitem is added per recognised column header, in column order. A
                         ' header whose text matches none of these cases adds nothing, so every
                         ' later value shifts one column left. Header texts must match exactly.
-                        For Each col In collection
+                        For Each col In ListView1.Columns
                             'Alternative to If...ElseIf statements. Below.
                             Select Case col.Text
                                 Case "Size"
@@ -229,22 +227,22 @@ Partial Public Class Form1
                     StatusLabel.Text = ListView1.Items.Count & " File loaded." 'If there's only one item.
                 End If
             ElseIf filescount > 0 Then
-                Dim statuslabeltext_dummy As String = Nothing
-                statuslabeltext_dummy = ("0 out of " & filescount.ToString & " Files loaded")
+                Dim statuslabeltext As String = Nothing
+                statuslabeltext = ("0 out of " & filescount.ToString & " Files loaded")
 
                 ' Comparing zero characters always yields 0, so the second test is always False.
                 ' Only a filter that does not start with "*.*" (case ignored) adds the filter
                 ' hint.
                 If Not String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) = 0 Or Not String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*", 0, 0, True) = 0 Then
-                    statuslabeltext_dummy += (", Check Source filter")
+                    statuslabeltext += (", Check Source filter")
                 End If
                 If My.Settings.showhiddenitems = False Then
-                    statuslabeltext_dummy += (", Hidden files not shown")
+                    statuslabeltext += (", Hidden files not shown")
                 End If
                 If My.Settings.showsystemitems = False Then
-                    statuslabeltext_dummy += (", System files not shown")
+                    statuslabeltext += (", System files not shown")
                 End If
-                StatusLabel.Text = statuslabeltext_dummy
+                StatusLabel.Text = statuslabeltext
             ElseIf filescount = 0 Then
                 StatusLabel.Text = "0 files in """ & ComboBox_Source_Dir.Text & """"
             End If
@@ -298,7 +296,7 @@ Partial Public Class Form1
 
                 For Each item In ListView1.Items
                     If My.Computer.FileSystem.DirectoryExists(ComboBox_Source_Dir.Text & item.text) Then
-                        filenames_list_wout_fullpath.Add(item.text.ToString)
+                        filenames_list_wout_fullpath.Add(item.text)
                     End If
                 Next
             End If
@@ -307,7 +305,7 @@ Partial Public Class Form1
             Listview1status.Text = "0 Folders."
             Dim newitem1 As ListViewItem = Nothing
             Try
-                Dim dummy_string = My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
+                My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
             Catch ex As Exception
                 MsgBox(ex.Message)
                 DisableRenameStart("Access to """ & ComboBox_Source_Dir.Text & """ was denied.")
@@ -324,7 +322,6 @@ Partial Public Class Form1
                 ToolStripProgressBar1.Maximum = My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text).Count
             End If
 
-            Dim di As System.IO.DirectoryInfo = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             For Each FolderName In My.Computer.FileSystem.GetDirectories(ComboBox_Source_Dir.Text)
                 ' FolderName is the full path; the filter below is matched against di2.Name, the
                 ' name the list shows.
@@ -350,25 +347,24 @@ Partial Public Class Form1
                     ' unsorted.
                     newitem1 = ListView1.Items(ListView1.Items.Count - 1)
                     If comboboxlistviewtype.SelectedIndex = 1 Then '"details view"
-                        Dim collection As ListView.ColumnHeaderCollection = ListView1.Columns
                         Dim col As ColumnHeader = Nothing
                         ' Nothing here means 0. Only files directly inside the folder are summed,
                         ' not subfolders. If listing fails, the sum so far (possibly 0) is shown.
-                        Dim totalfoldersizedummy As Double = Nothing
+                        Dim totalfoldersize As Double = Nothing
                         Try
                             For Each File In My.Computer.FileSystem.GetFiles(FolderName)
 
                                 Dim info As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(File)
-                                totalfoldersizedummy += info.Length
+                                totalfoldersize += info.Length
                             Next
                         Catch ex As Exception
 
                         End Try
-                        For Each col In collection
+                        For Each col In ListView1.Columns
                             'Alternative to If...ElseIf statements. Below.
                             Select Case col.Text
                                 Case "Size"
-                                    newitem1.SubItems.Add(roundandreturnfilesize(totalfoldersizedummy))
+                                    newitem1.SubItems.Add(roundandreturnfilesize(totalfoldersize))
                                 Case "Created"
                                     newitem1.SubItems.Add(di2.CreationTime.ToString)
 
@@ -418,21 +414,21 @@ Partial Public Class Form1
                     StatusLabel.Text = ListView1.Items.Count & " Folder loaded." 'If there's only one item.
                 End If
             ElseIf filescount > 0 Then
-                Dim statuslabeltext_dummy As String = Nothing
-                statuslabeltext_dummy = ("0 out of " & filescount.ToString & " Folders loaded")
+                Dim statuslabeltext As String = Nothing
+                statuslabeltext = ("0 out of " & filescount.ToString & " Folders loaded")
 
                 ' Comparing zero characters always yields 0, so only a filter not starting with
                 ' "*.*" adds the filter hint here.
                 If Not String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*.*", 0, 3, True) = 0 Or Not String.Compare(ComboBox_SourceDir_Wildcard.Text, 0, "*", 0, 0, True) = 0 Then
-                    statuslabeltext_dummy += (", Check Source filter")
+                    statuslabeltext += (", Check Source filter")
                 End If
                 If My.Settings.showhiddenitems = False Then
-                    statuslabeltext_dummy += (", Hidden folders not shown")
+                    statuslabeltext += (", Hidden folders not shown")
                 End If
                 If My.Settings.showsystemitems = False Then
-                    statuslabeltext_dummy += (", System folders not shown")
+                    statuslabeltext += (", System folders not shown")
                 End If
-                StatusLabel.Text = statuslabeltext_dummy
+                StatusLabel.Text = statuslabeltext
             ElseIf filescount = 0 Then
                 StatusLabel.Text = "0 folders in """ & ComboBox_Source_Dir.Text & """"
             End If
