@@ -259,7 +259,7 @@ Partial Public Class Form1
 
         ' The character codes are 34 ", 92 \, 47 /, 58 :, 42 *, 63 ?, 124 |, 61 =, 62 > and 60 <.
         ' If any of them is present, quick rename is disabled until the text is free of them.
-        If textboxquickrename.Text.Contains(Convert.ToChar(ChrW(34))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(92))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(47))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(58))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(42))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(63))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(124))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(61))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(62))) Or textboxquickrename.Text.Contains(Convert.ToChar(ChrW(60))) Then
+        If textboxquickrename.Text.Contains(ChrW(34)) Or textboxquickrename.Text.Contains(ChrW(92)) Or textboxquickrename.Text.Contains(ChrW(47)) Or textboxquickrename.Text.Contains(ChrW(58)) Or textboxquickrename.Text.Contains(ChrW(42)) Or textboxquickrename.Text.Contains(ChrW(63)) Or textboxquickrename.Text.Contains(ChrW(124)) Or textboxquickrename.Text.Contains(ChrW(61)) Or textboxquickrename.Text.Contains(ChrW(62)) Or textboxquickrename.Text.Contains(ChrW(60)) Then
             'Character issues
             textboxquickrename.BackColor = My.Settings.ERRORCOLOR
             disablequickrename()
@@ -308,13 +308,11 @@ Partial Public Class Form1
 
     End Sub
     Private Sub button_sourcedirup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_sourcedirup.Click
-        Dim textboxstring As String
         ' A drive root such as "C:\" has 3 characters, so the length check stops before Parent
         ' would return Nothing at a root. For example, "C:\a" (4) moves up to "C:\", and then the
         ' button does nothing.
         If ComboBox_Source_Dir.Text <> String.Empty And Len(ComboBox_Source_Dir.Text) > 3 Then
-            textboxstring = ComboBox_Source_Dir.Text
-            Dim info = My.Computer.FileSystem.GetDirectoryInfo(textboxstring)
+            Dim info = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Source_Dir.Text)
             ComboBox_Source_Dir.Text = info.Parent.FullName
 
             Populate_listbox1()
@@ -324,12 +322,10 @@ Partial Public Class Form1
     End Sub
     Private Sub button_destinationdirup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_destinationdirup.Click
 
-        Dim textboxstring As String
         ' The placeholder text stored in My.Settings.copysourcedirtextstring is not a path, so it
         ' is never walked up.
         If ComboBox_Destination_dir.Text <> String.Empty And Len(ComboBox_Destination_dir.Text) > 3 And ComboBox_Destination_dir.Text <> My.Settings.copysourcedirtextstring Then
-            textboxstring = ComboBox_Destination_dir.Text
-            Dim info = My.Computer.FileSystem.GetDirectoryInfo(textboxstring)
+            Dim info = My.Computer.FileSystem.GetDirectoryInfo(ComboBox_Destination_dir.Text)
             ComboBox_Destination_dir.Text = info.Parent.FullName
 
             Populate_listbox2()
@@ -431,7 +427,6 @@ Partial Public Class Form1
     ''' escaped.
     ''' </summary>
     Public Function buildrenamesettingslist() As Object
-        Dim settingsarray() As String
         Dim settingslist As New List(Of String)
         Dim replaceextensionsstring As String
         Dim replacecharsstring As String = "REPLACECHARS>"
@@ -535,8 +530,7 @@ Partial Public Class Form1
         settingslist.Add("CheckBox_filecreateddate>" & CheckBox_filecreateddate.Checked.ToString)
         settingslist.Add("CheckBox_filemodifieddate>" & CheckBox_filemodifieddate.Checked.ToString)
 
-        settingsarray = settingslist.ToArray
-        Return settingsarray
+        Return settingslist.ToArray
     End Function
 
 End Class

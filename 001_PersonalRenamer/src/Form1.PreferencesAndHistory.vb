@@ -43,7 +43,7 @@ Partial Public Class Form1
             ComboBox_Destination_dir.Text = FolderBrowserDialog1.SelectedPath
             ' Tag keeps its own copy of the chosen destination path, separate from whatever is
             ' typed later.
-            ComboBox_Destination_dir.Tag = ComboBox_Destination_dir.Text.ToString
+            ComboBox_Destination_dir.Tag = ComboBox_Destination_dir.Text
             Populate_listbox2()
         End If
     End Sub
@@ -363,10 +363,8 @@ Partial Public Class Form1
     Public Sub loadallcolors()
         ListView1.ForeColor = My.Settings.Listview1forecolor
         ListView2.ForeColor = My.Settings.Listview2forecolor
-        Dim opacityv As Double = Nothing
         ' Opacity is stored as a percentage. A value of 80 gives 0.8.
-        opacityv = My.Settings("RenamerOpacity") / 100
-        Me.Opacity = opacityv
+        Me.Opacity = My.Settings("RenamerOpacity") / 100
     End Sub
 
     Public Sub loadpreferences()

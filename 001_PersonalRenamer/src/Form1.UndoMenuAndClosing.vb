@@ -86,7 +86,7 @@ Partial Public Class Form1
         ' the "?"-separated list. The menu is closed first, so the next undo is chosen from a menu
         ' built afresh.
         ContextMenuStripUNDO.Close()
-        UNDOARENAME(CInt(Convert.ToSingle(Split(e.ClickedItem.Name, "-")(1))))
+        UNDOARENAME(CInt(Split(e.ClickedItem.Name, "-")(1)))
     End Sub
 
 

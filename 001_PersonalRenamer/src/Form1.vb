@@ -149,7 +149,7 @@ Partial Public Class Form1
     Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
 
-#Region "Global Variablesddd"
+#Region "Global Variables"
     ''' <summary>
     ''' Starts as True, so the preview fills from the start; loading a settings file turns it off
     ''' while the file is read.

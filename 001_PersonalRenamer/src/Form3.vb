@@ -212,11 +212,9 @@ Public Class Form3
         'SCROLL BAR(s)
         My.Settings("RenamerOpacity") = HScrollBar_Form1Opacity.Value
         Label_Opacity.Text = CStr(HScrollBar_Form1Opacity.Value) & "%"
-        Dim _value As Double : _value = 0.0
         ' The stored value is a percentage and Form1.Opacity takes a fraction: 75 becomes 0.75,
         ' and the lowest value, 30, becomes 0.3.
-        _value = My.Settings("RenamerOpacity") / 100
-        Form1.Opacity = _value
+        Form1.Opacity = My.Settings("RenamerOpacity") / 100
     End Sub
 
     Private Sub Button_restorecurrentcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_restorecurrentcolor.Click
