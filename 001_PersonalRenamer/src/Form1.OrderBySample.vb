@@ -30,4 +30,9 @@ Partial Public Class Form1
         MsgBox(output.ToString)
     End Sub
 
+    Public Structure Pet
+        Public Name As String
+        Public Age As Integer
+    End Structure
+
 End Class

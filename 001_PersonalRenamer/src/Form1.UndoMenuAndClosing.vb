@@ -89,10 +89,4 @@ Partial Public Class Form1
         UNDOARENAME(CInt(Split(e.ClickedItem.Name, "-")(1)))
     End Sub
 
-
-    Public Structure Pet
-        Public Name As String
-        Public Age As Integer
-    End Structure
-
 End Class
